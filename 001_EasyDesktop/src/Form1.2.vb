@@ -18,7 +18,6 @@ Partial Public Class Form1
 #Disable Warning IDE0044 ' 진단도구 권고 사항 추가
     Private color2 As RadColorDialogForm
 #Enable Warning IDE0044 ' 진단도구 권고 사항 추가
-    Private Declare Function GetActiveWindow Lib "user32" () As IntPtr
 
 #Disable Warning IDE0044 ' 진단도구 권고 사항 추가
 #Disable Warning CS0649 ' Warning CS0649 '<variable>'는 항상 기본값으로 유지됩니다.
@@ -416,7 +415,7 @@ Partial Public Class Form1
     Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs)
 
     End Sub
-    Private Sub Form1_MouseWheel(sender As Object, e As MouseEventArgs)
+    Private Sub Form1_MouseWheel(sender As Object, e As MouseEventArgs) Handles Me.MouseWheel
         On Error Resume Next
         ' Wheel turns only change pages while this form is the active window of its thread, so a
         ' dialog on top does not scroll the pages behind it.
@@ -541,7 +540,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Private Sub Form1_Move(sender As Object, e As EventArgs)
+    Private Sub Form1_Move(sender As Object, e As EventArgs) Handles Me.Move
         On Error Resume Next
         ' In forced full screen, any move snaps the form back to the working area's origin and
         ' size.
@@ -552,7 +551,7 @@ Partial Public Class Form1
             Me.Height = SystemInformation.WorkingArea.Height
         End If
     End Sub
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         On Error Resume Next
         ' The panel is hidden while its rows are resized and shown at the end. When the form is
         ' minimized it stays hidden until the next resize.

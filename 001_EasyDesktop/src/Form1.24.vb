@@ -548,7 +548,7 @@ NextDrive:
 
     End Sub
 
-    Private Sub Form1_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub Form1_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
 
         On Error Resume Next
         ' While full screen is forced, every resize snaps the form back to the primary screen's

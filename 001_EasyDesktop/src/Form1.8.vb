@@ -11,10 +11,6 @@ Partial Public Class Form1
 
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
 
-    <DllImport("user32.dll", SetLastError:=True)> _
-    Private Shared Function GetActiveWindow() As IntPtr
-    End Function
-
     ''' <summary>
     ''' Moves to the next page and wraps from 18 to 1. currentpage changes before the page's own
     ''' button handler is called. A value outside 1 to 18 leaves the page unchanged.

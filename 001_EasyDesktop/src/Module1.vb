@@ -13,10 +13,6 @@ Module Module1
     Public Function SHGetKnownFolderPath(ByRef rfid As Guid, ByVal dwFlags As UInt32, ByVal hToken As IntPtr, ByRef np As IntPtr) As Integer
     End Function
 
-    <DllImport("user32.dll", EntryPoint:="keybd_event", SetLastError:=True, CharSet:=CharSet.Unicode, ExactSpelling:=True, CallingConvention:=CallingConvention.StdCall)>
-    Public Function keybd_event(ByVal bVk As Integer, ByVal bScan As Integer, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer) As Boolean
-    End Function
-
     Public fontsizeoverride As String
     Public overridesize As Integer
     Public istrial, isloading As Integer
@@ -58,8 +54,6 @@ Module Module1
     Public Declare Function GetDesktopWindow Lib "user32.dll" Alias "GetDesktopWindow" () As IntPtr
     Public Declare Function BringWindowToTop Lib "user32" (ByVal hwnd As Long) As Long
     Public Declare Function FindWindowEx Lib "user32.dll" Alias "FindWindowExA" (ByVal hWnd1 As Integer, ByVal hWnd2 As Integer, ByVal lpsz1 As String, ByVal lpsz2 As String) As Integer
-    Public Declare Function GetCursorPos Lib "user32.dll" Alias "GetCursorPos" (ByRef lpPoint As Point) As Boolean
-    Public Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal vKey As Keys) As Short
     Public dragcursor As Cursor
     Public locked As Integer
     Public sorting As Integer
@@ -1713,9 +1707,6 @@ skippassword:
         Dim hIcon As IntPtr
         Dim hProcess As IntPtr
     End Structure
-    <DllImport("Shell32", EntryPoint:="ShellExecuteEx", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Public Function ShellExecuteEx(ByRef lpExecInfo As SHELLEXECUTEINFO) As Boolean
-    End Function
     Public Sub ShowProps(ByVal Filename As String, ByVal OwnerhWnd As IntPtr)
         On Error Resume Next
         Dim SEI As SHELLEXECUTEINFO
@@ -1737,23 +1728,9 @@ skippassword:
         ret = ShellExecuteEx(SEI)
 
     End Sub
-    <DllImport("user32.dll", EntryPoint:="GetWindowText", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Public Function GetWindowText(ByVal hwnd As IntPtr, ByVal lpString As System.Text.StringBuilder,
-        ByVal cch As Integer) As Integer
-    End Function
     Public Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" _
             (ByVal lpClassName As String, ByVal lpWindowName As String) _
         As IntPtr
-    Public Declare Function GetWindowText Lib "user32.dll" Alias "GetWindowTextA" _
-      (ByVal hwnd As IntPtr, ByVal lpString As String, _
-        ByVal cch As Integer) As Integer
-    Public Declare Function GetWindowTextLength Lib "user32.dll" Alias "GetWindowTextLengthA" _
-      (ByVal hwnd As IntPtr) As Integer
-
-    Public Declare Function IsWindowVisible Lib "user32.dll" Alias "IsWindowVisible" _
-      (ByVal hwnd As IntPtr) As Boolean
-    Public Declare Function GetWindow Lib "user32" _
-     (ByVal hwnd As IntPtr, ByVal uCmd As Integer) As IntPtr
 
     Public Const GW_HWNDNEXT = 2
     Public Const GW_HWNDFIRST = 0
@@ -1794,21 +1771,13 @@ skippassword:
     Public Const SEE_MASK_IDLIST = &H4
 
     Declare Function SHGetSpecialFolderLocation Lib "shell32.dll" (ByVal hwnd As Integer, ByVal folderid As Integer, ByRef shidl As ITEMIDLIST) As Long
-    Declare Function GetForegroundWindow Lib "User32.DLL" () As IntPtr
-    Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Integer) As Integer
-    Declare Function ShowWindow Lib "User32.DLL" (ByVal hwnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
-    Declare Function IsIconic Lib "user32.dll" (ByVal hwnd As IntPtr) As Boolean
-    Declare Function GetWindowThreadProcessId Lib "User32.DLL" (ByVal hwnd As IntPtr, ByRef lpdwProcessId As Integer) As Integer
-    Public Declare Function AttachThreadInput Lib "user32.dll" (ByVal idAttach As UInteger, ByVal idAttachTo As UInteger, ByVal fAttach As Boolean) As Boolean
 
     Private Const KEYEVENTF_KEYUP As Integer = &H2
-    Private Const VK_LWIN As Integer = &H5B
+    Public Const VK_LWIN As Integer = &H5B
+    Public Const VK_TAB As Integer = &H9
+    Public Const SW_RESTORE As Integer = 9
+    Public Const SW_SHOW As Integer = 5
 
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte,
-                         ByVal bScan As Byte, ByVal dwFlags As Long,
-                         ByVal dwExtraInfo As Long)
-    Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
     Private Declare Function CreatePopupMenu Lib "user32.dll" Alias _
     "CreatePopupMenu" () As Integer
 
