@@ -78,6 +78,23 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub LaunchesStartupTilesWithoutAskingTheirPassword()
+        Dim script = IO.Path.Combine(DataRoot, "startup.sh")
+        Dim ran = IO.Path.Combine(DataRoot, "startup-ran.txt")
+        IO.Directory.CreateDirectory(DataRoot)
+        IO.File.Delete(ran)
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ran >> " & ran & vbLf)
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        StartProgram("page2.dat", Tile(5, "title", "At start", "commandline", script, "launchatstartup", "yes", "password", "pw", "prompt", "Sure?"))
+        For i As Integer = 1 To 50
+            If IO.File.Exists(ran) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(IO.File.Exists(ran))
+        Assert.Equal(0, OnUi(Function() Global.EasyDesktop.Module1.startuplaunch))
+    End Sub
+
+    <Fact>
     Public Sub CreatesAMissingDataFolder()
         StopProgram()
         If IO.Directory.Exists(DataPath) Then IO.Directory.Delete(DataPath, True)
