@@ -287,7 +287,7 @@ Partial Public Class Form1
     ''' Sets the icon type of the tile being edited on the current page to "0", which means no
     ''' icon.
     ''' </summary>
-    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         On Error Resume Next
         On Error Resume Next
         Dim iniFilename As String

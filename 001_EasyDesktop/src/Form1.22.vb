@@ -415,10 +415,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same steps, with icon code "9". There is no Handles clause, so this runs only if the event
-    ''' is attached elsewhere.
+    ''' Same steps, with icon code "9".
     ''' </summary>
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         On Error Resume Next
         Dim ipath As String
 

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' icons.dat file and to the current page's file, then redraws the menu. Under On Error Resume
     ''' Next a failing step is skipped and the later steps still run.
     ''' </summary>
-    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
         On Error Resume Next
         On Error Resume Next
         Dim IniFile As String
@@ -84,7 +84,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as the icon "10" handler, but stores icon "11".
     ''' </summary>
-    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
         On Error Resume Next
         Dim IniFile As String
 
@@ -144,7 +144,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as the icon "10" handler, but stores icon "12".
     ''' </summary>
-    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
         On Error Resume Next
         On Error Resume Next
         Dim IniFile As String

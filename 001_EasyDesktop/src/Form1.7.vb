@@ -589,13 +589,14 @@ restorefiles:
             ' Finds the last entry that has to move. The scan starts two past the cleared slot and
             ' stops at the first empty title, so lastitem ends two below that gap. Example:
             ' clearing 10 with titles up to 14 and 15 empty gives lastitem 13. Entries 11 to 14
-            ' then move to 10 to 13, and 14 is cleared.
+            ' then move to 10 to 13, and 14 is cleared. With no gap up to 1296, 1296 moves to
+            ' 1295 and is cleared.
+            lastitem = 1295
             For loopedback As Integer = (currentitem + 2) To (1296)
                 If menutitle(loopedback) = "" Then
                     lastitem = loopedback - 2
                     Exit For
                 End If
-                lastitem = 1296
             Next loopedback
             createcache = 1
             ' Each pass copies entry looped + 1 into looped, so the list closes up from the top.
@@ -607,11 +608,14 @@ restorefiles:
             Next looped
             clearitem(lastitem + 1)
         End If
-        ' After any clear or shift, all seven arrays are written back to their files, so every
+        ' After any clear or shift, all eight arrays are written back to their files, so every
         ' file agrees with the redrawn menu. File number 1 is closed before it is reopened for the
         ' next file.
         FileOpen(1, mainpath & "\title.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
         FilePut(1, menutitle, , False, False)
+        FileClose(1)
+        FileOpen(1, mainpath & "\startups.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
+        FilePut(1, startups, , False, False)
         FileClose(1)
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
         FilePut(1, icons, , False, False)

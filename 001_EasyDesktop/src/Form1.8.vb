@@ -301,11 +301,11 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        ' Stays 1297 when every title from the selected slot through 1296 is filled, so the run
-        ' then ends at slot 1296.
-        until = 1297
+        ' Stays one past the page's last slot when every title from the selected slot to the end
+        ' of the page is filled, so the run then ends at the page's last slot.
+        until = tempvar + 73
 
-        For i = currentitem To 1296
+        For i = currentitem To tempvar + 72
             If menutitle(i) = "" Then
                 until = i
                 Exit For

@@ -185,7 +185,8 @@ Public Module Harness
     ''' <summary>Reads one value of an INI data file the way the program reads it.</summary>
     Public Function ReadIni(ByVal file As String, ByVal section As String, ByVal key As String) As String
         Dim buffer As String = Space(1024)
-        Return Left(buffer, Global.NativeStandIns.Kernel32StandIns.GetPrivateProfileString(section, key, "", buffer, 1024, IO.Path.Combine(DataPath, file)))
+        Dim length As Integer = Global.NativeStandIns.Kernel32StandIns.GetPrivateProfileString(section, key, "", buffer, 1024, IO.Path.Combine(DataPath, file))
+        Return Left(buffer, length)
     End Function
 
     ''' <summary>A tile's section of a page file.</summary>
