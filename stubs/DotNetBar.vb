@@ -690,6 +690,16 @@ Namespace DevComponents.DotNetBar
             MyBase.OnFontChanged(e)
         End Sub
 
+        Protected Overrides Sub OnBackColorChanged(e As EventArgs)
+            strip.BackColor = BackColor
+            MyBase.OnBackColorChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnForeColorChanged(e As EventArgs)
+            strip.ForeColor = ForeColor
+            MyBase.OnForeColorChanged(e)
+        End Sub
+
         ' A LabelItem with Stretch takes the width the other items leave.
         Private Sub StretchItems()
             If stretching OrElse Not built Then Return

@@ -64,6 +64,8 @@ Partial Public Class Form1
         Telerik.WinControls.UI.ColorDialogLocalizationProvider.CurrentProvider = New CustomColorDialogLocalizationProvider()
 
         applysettings()
+        If readsetting("centeratstartup", "no") = "yes" Then CenterToScreen()
+        If readsetting("loadmin", "no") = "yes" Then WindowState = FormWindowState.Minimized
         Dim startpage As String = readsetting("thestartuppage", "Remember last")
         If startpage = "Remember last" Then startpage = readsetting("lastpage", "1")
         currentpage = Val(startpage)
@@ -100,6 +102,31 @@ Partial Public Class Form1
         cornermode = readsetting("corners", "Disabled")
         ' Timer2 ticks every 500 ms, so "2 seconds" is 4 ticks.
         cornerdelay = Val(readsetting("cornerdelay", "1 second")) * 2
+        NotifyIcon1.Visible = (readsetting("enablespecialchar", "yes") = "yes")
+        If readsetting("usebackimage", "no") = "yes" And IO.File.Exists(readsetting("backimage", "")) Then
+            BackgroundImage = Image.FromFile(readsetting("backimage", ""))
+            ' The sizing labels None, Tile, Center, Stretch and Zoom are the ImageLayout names.
+            BackgroundImageLayout = [Enum].Parse(GetType(ImageLayout), readsetting("backimagemode", "None"))
+        Else
+            BackgroundImage = Nothing
+        End If
+        If readsetting("toolbarcolor", "") <> "" Then
+            Bar1.BackColor = ColorTranslator.FromOle(HexToLong(readsetting("toolbarcolor", "")))
+            Bar2.BackColor = Bar1.BackColor
+        End If
+        If readsetting("toolbartext", "") <> "" Then
+            Bar1.ForeColor = ColorTranslator.FromOle(HexToLong(readsetting("toolbartext", "")))
+            Bar2.ForeColor = Bar1.ForeColor
+        End If
+        ' The menu font: the tiles take its family and style; button72_Resize gives them its size.
+        If readsetting("menufont", "") <> "" Then
+            Dim menufont As Font = New FontConverter().ConvertFromInvariantString(readsetting("menufont", ""))
+            For i As Integer = 1 To 72
+                MyPanel1.Controls("button" & i).Font = menufont
+            Next
+            fontsizeoverride = "yes"
+            overridesize = menufont.Size
+        End If
         greeting()
     End Sub
 
