@@ -61,9 +61,8 @@ Partial Public Class Form1
         ' Spaces around the digits, which the pattern lets through, are ignored by the conversion,
         ' so " 7 " becomes 7.
         newpage = Convert.ToInt32(dialogtext)
-        ' Page 1 is never accepted as the page to swap with. It can still take part in a swap when
-        ' it is the current page, since the blocks below handle currentpage = 1.
-        If newpage = 1 Then
+        ' There is no page 0 to swap with (an entry such as "7 7" that fails to convert also leaves 0).
+        If newpage = 0 Then
             MsgBox("You must enter a page number to swap with.", vbCritical, "EasyDesktop")
             Exit Sub
         End If
@@ -73,7 +72,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         ' The arrays are indexed by page number, so this range check has to stay ahead of the
-        ' first pagepasswords(newpage) lookup. Entries such as "0" or "19" pass the digit check
+        ' first pagepasswords(newpage) lookup. Entries such as "19" pass the digit check
         ' and are stopped here.
         If newpage < 1 Or newpage > 18 Then
             MsgBox("You must enter a page number to swap with.", vbCritical, "EasyDesktop")
@@ -104,6 +103,7 @@ Partial Public Class Form1
         ' named Notes it reads "Notes - EasyDesktop 10".
         Me.Text = pagenames(currentpage) & " - EasyDesktop 10"
         pagescolors(currentpage) = pagescolors(newpage)
+        BackColor = ColorTranslator.FromOle(HexToLong(pagescolors(currentpage)))
         ' The overwrite flag is needed because the current page's file already exists; its old
         ' contents are safe in the hold file.
         File.Copy(mainpath & "\page" & Format(newpage, "#") & ".dat", mainpath & "\page" & Format(currentpage, "#") & ".dat", True)

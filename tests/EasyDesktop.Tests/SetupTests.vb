@@ -8,11 +8,9 @@ Public Class SetupTests
         Return If(h < 13, m, If(h < 19, a, e))
     End Function
 
-    ''' <summary>A value of settings.dat [main] (Harness.ReadIni hands back the unfilled buffer).</summary>
+    ''' <summary>A value of settings.dat [main].</summary>
     Private Shared Function Setting(ByVal key As String) As String
-        Dim buffer As String = Space(1024)
-        Dim length = Global.NativeStandIns.Kernel32StandIns.GetPrivateProfileString("main", key, "", buffer, 1024, Path.Combine(DataPath, "settings.dat"))
-        Return Left(buffer, length)
+        Return ReadIni("settings.dat", "main", key)
     End Function
 
     ''' <summary>
