@@ -329,7 +329,8 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Function CreateView() As ToolStripItem
             Dim mi As New ToolStripMenuItem() With {.ImageScaling = ToolStripItemImageScaling.None}
             AddHandler mi.Click, Sub()
-                                     If SubItems.Count = 0 Then RaiseClick()
+                                     ' A bar button that opens its menu on click also raises Click.
+                                     If SubItems.Count = 0 OrElse (Parent Is Nothing AndAlso AutoExpandOnClick) Then RaiseClick()
                                  End Sub
             AddHandler mi.DropDownOpening, Sub() RaisePopupOpen()
             AddHandler mi.DropDownClosed, Sub() RaisePopupClose()

@@ -96,20 +96,13 @@ Public Module Harness
     Public Sub ExpectMessage(ByVal result As DialogResult, Optional ByVal texts As List(Of String) = Nothing)
         Expect(Function(f)
                    If TypeOf f Is Dialog1 Then Return False
-                   If texts IsNot Nothing Then texts.Add(f.Text & "|" & String.Join("|", AllText(f)))
+                   ' Mono's message box keeps its text in a private field.
+                   Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   If texts IsNot Nothing Then texts.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                    f.DialogResult = result
                    Return True
                End Function)
     End Sub
-
-    Private Function AllText(ByVal c As Control) As List(Of String)
-        Dim list As New List(Of String)
-        For Each child As Control In c.Controls
-            If child.Text <> "" Then list.Add(child.Text)
-            list.AddRange(AllText(child))
-        Next
-        Return list
-    End Function
 
     Public Function PendingAnswers() As Integer
         SyncLock answers
