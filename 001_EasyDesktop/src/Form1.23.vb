@@ -206,7 +206,7 @@ Partial Public Class Form1
     ''' Shows the system properties dialog for the drive held in spacedrives(1), passing this form's
     ''' handle. Any error is skipped.
     ''' </summary>
-    Private Sub MicroChartItem1_Click(sender As Object, e As EventArgs)
+    Private Sub MicroChartItem1_Click(sender As Object, e As EventArgs) Handles MicroChart1.Click
         On Error Resume Next
 
         ShowProps(spacedrives(1), Me.Handle)

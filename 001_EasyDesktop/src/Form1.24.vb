@@ -38,7 +38,7 @@ Partial Public Class Form1
     ''' This rebuilds the drive pie charts every time the popup opens. Qualifying drives are taken
     ''' in letter order from a to z and fill slots 1 to 13.
     ''' </summary>
-    Private Sub ButtonItem123_PopupOpen(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.PopupOpenEventArgs)
+    Private Sub ButtonItem123_PopupOpen(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.PopupOpenEventArgs) Handles ButtonItem123.PopupOpen
 
         ' Any error moves on to the next statement. The cursor reset at the end is therefore still
         ' reached if a drive query fails.
@@ -398,7 +398,7 @@ NextDrive:
     End Sub
 
 
-    Private Sub MicroChart2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart2.Click
 
         On Error Resume Next
         ' The index matches the chart number because slots are numbered from 1 in the scan. If no
@@ -408,84 +408,84 @@ NextDrive:
 
     End Sub
 
-    Private Sub MicroChart3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart3.Click
 
         On Error Resume Next
         ShowProps(spacedrives(3), Me.Handle)
     End Sub
 
-    Private Sub MicroChart4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart4.Click
 
         On Error Resume Next
         ShowProps(spacedrives(4), Me.Handle)
 
     End Sub
 
-    Private Sub MicroChart5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart5.Click
 
         On Error Resume Next
         ShowProps(spacedrives(5), Me.Handle)
     End Sub
 
-    Private Sub MicroChart6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart6.Click
 
         On Error Resume Next
         ShowProps(spacedrives(6), Me.Handle)
     End Sub
 
-    Private Sub MicroChart7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart7.Click
 
         On Error Resume Next
         ShowProps(spacedrives(7), Me.Handle)
     End Sub
 
-    Private Sub MicroChart8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart8.Click
 
         On Error Resume Next
         ShowProps(spacedrives(8), Me.Handle)
     End Sub
 
-    Private Sub MicroChart9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart9.Click
 
 
         On Error Resume Next
         ShowProps(spacedrives(9), Me.Handle)
     End Sub
 
-    Private Sub MicroChart10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart10.Click
 
         On Error Resume Next
         ShowProps(spacedrives(10), Me.Handle)
     End Sub
 
-    Private Sub MicroChart11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart11.Click
 
         On Error Resume Next
         ShowProps(spacedrives(11), Me.Handle)
     End Sub
 
-    Private Sub MicroChart12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart12.Click
 
         On Error Resume Next
         ShowProps(spacedrives(12), Me.Handle)
     End Sub
 
-    Private Sub MicroChart13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MicroChart13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicroChart13.Click
 
         On Error Resume Next
         ShowProps(spacedrives(13), Me.Handle)
     End Sub
 
 
-    Private Sub ButtonItem98_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonItem98_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem98.Click
         On Error Resume Next
 
-        Process.Start("explorer.exe", "/e,/select,c" & vbCrLf & "            ")
+        Process.Start("explorer.exe", "/e,::{20D04FE0-3AEA-1069-A2D8-08002B30309D}")
 
     End Sub
 
 
-    Private Sub ButtonItem125_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonItem125_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem125.Click
 
         On Error Resume Next
 
@@ -526,7 +526,7 @@ NextDrive:
     End Sub
 
 
-    Private Sub ButtonItem126_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonItem126_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem126.Click
 
         On Error Resume Next
 
@@ -567,7 +567,7 @@ NextDrive:
     End Sub
 
 
-    Private Sub ButtonItem121_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonItem121_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem121.Click
 
         Dim path As String
         Dim startmenu As String
