@@ -10,6 +10,7 @@ Public Module Harness
     Private ui As Control
     Private answers As New Queue(Of Func(Of Form, Boolean))
     Private seen As New HashSet(Of Form)
+    Private unexpected As New Dictionary(Of Form, DateTime)
     Public ReadOnly DataRoot As String = IO.Path.Combine(IO.Path.GetTempPath(), "ed-tests-" & Process.GetCurrentProcess().Id)
 
     Private Sub StartUiThread()
@@ -117,7 +118,12 @@ Public Module Harness
             SyncLock answers
                 If answers.Count > 0 Then answer = answers.Peek()
             End SyncLock
-            If answer Is Nothing Then Continue For
+            If answer Is Nothing Then
+                ' A window no test expected is cancelled after 10 seconds, so no test waits forever.
+                If Not unexpected.ContainsKey(f) Then unexpected(f) = DateTime.Now
+                If DateTime.Now - unexpected(f) > TimeSpan.FromSeconds(10) Then f.DialogResult = DialogResult.Cancel
+                Continue For
+            End If
             If answer(f) Then
                 seen.Add(f)
                 SyncLock answers
@@ -133,6 +139,9 @@ Public Module Harness
     ''' </summary>
     Public Function StartProgram(ByVal ParamArray files() As String) As Form1
         StopProgram()
+        SyncLock answers
+            answers.Clear()
+        End SyncLock
         If IO.Directory.Exists(DataPath) Then IO.Directory.Delete(DataPath, True)
         IO.Directory.CreateDirectory(DataPath)
         For i As Integer = 0 To files.Length - 2 Step 2
