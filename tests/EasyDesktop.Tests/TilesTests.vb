@@ -16,7 +16,7 @@ Public Class TilesTests
 
     ''' <summary>Starts the program on a page 1 whose tiles run the test script.</summary>
     Private Function Start() As Form1
-        Return StartProgram("settings.dat", "[main]" & vbCrLf & "morning=Hello user" & vbCrLf & "afternoon=Hello user" & vbCrLf & "evening=Hello user" & vbCrLf & "defaulttext=" & vbCrLf & "defaultback=" & vbCrLf,
+        Return StartProgram("settings.dat", "[main]" & vbCrLf & "morning=Hello user" & vbCrLf & "afternoon=Hello user" & vbCrLf & "evening=Hello user" & vbCrLf,
                             "page1.dat", Tile(1, "title", "One", "commandline", Script, "switches", "one") &
                                          Tile(2, "title", "Two", "commandline", Script, "switches", "two", "description", "Runs the script") &
                                          Tile(3, "title", "Secret", "commandline", Script, "switches", "secret", "password", "pw") &
@@ -134,6 +134,8 @@ Public Class TilesTests
         Assert.Equal("mover", ReadIni("page1.dat", "9", "switches"))
         Assert.Equal("", ReadIni("page1.dat", "6", "title"))
         Assert.Equal({"Mover", ""}, OnUi(Function() {StartTests.TileOf(f, 9).Text, StartTests.TileOf(f, 6).Text}))
+        ' The emptied tile keeps the tiles' own colours (a new data folder has no default colours yet).
+        Assert.Equal(OnUi(Function() StartTests.TileOf(f, 7).Style.BackColor1.Resolve().ToArgb()), OnUi(Function() StartTests.TileOf(f, 6).Style.BackColor1.Resolve().ToArgb()))
 
         Shift(f, True)
         Try
