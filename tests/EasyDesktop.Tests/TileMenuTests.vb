@@ -184,6 +184,8 @@ Public Class TileMenuTests
                              Return text
                          End Function)
         Assert.Contains(target, facts)
+        Assert.Contains("3 bytes", facts)
+        Assert.Contains(IO.File.GetLastWriteTime(target).ToString(), facts)
         For Each cancel In {f.ToolStripMenuItem1, f.CancelToolStripMenuItem}
             OnUi(Sub()
                      GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(StartTests.TileOf(f, 1), {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})

@@ -15,24 +15,6 @@ Public Class Win32Tests
     End Sub
 
     <Fact>
-    Public Sub FilePropertiesShowsTheTargetFileFacts()
-        Dim target = IO.Path.Combine(IO.Path.GetTempPath(), "ed-props-target.txt")
-        IO.File.WriteAllText(target, "12345")
-        Dim f = StartProgram("page1.dat", Tile(1, "title", "Target", "commandline", target))
-        Dim facts = OnUi(Function()
-                             Global.EasyDesktop.Module1.editwhichbutton = 1
-                             f.FilePropertiesToolStripMenuItem.PerformClick()
-                             Dim shown = Application.OpenForms(Global.NativeStandIns.Shell32StandIns.PropertiesFormName)
-                             Dim text = shown.Controls.Find("Facts", True)(0).Text
-                             shown.Close()
-                             Return text
-                         End Function)
-        Assert.Contains(target, facts)
-        Assert.Contains("5 bytes", facts)
-        Assert.Contains(IO.File.GetLastWriteTime(target).ToString(), facts)
-    End Sub
-
-    <Fact>
     Public Sub FontSamplesScreenMetrics()
         Assert.Equal(Screen.PrimaryScreen.Bounds.Width, Global.FontSamples.Module1.GetSystemMetrics(0))
         Assert.Equal(Screen.PrimaryScreen.Bounds.Height, Global.FontSamples.Module1.GetSystemMetrics(1))
