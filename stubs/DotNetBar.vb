@@ -20,6 +20,7 @@ Namespace DevComponents.DotNetBar
     End Enum
     Public Enum eBorderSide
         None = 0
+        All = 15
     End Enum
     Public Enum eDotNetBarStyle
         Office2003 = 2
@@ -463,7 +464,7 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
         ' The set colour, else a plain colour for the scheme part.
-        Public Function Resolve() As Color
+        Friend Function Resolve() As Color
             If Not _color.IsEmpty Then Return _color
             Select Case _part
                 Case eColorSchemePart.PanelBackground, eColorSchemePart.PanelBackground2 : Return Color.FromArgb(221, 231, 238)

@@ -44,9 +44,9 @@ Partial Public Class Form1
         iswindows10 = If(Environment.OSVersion.Platform = PlatformID.Win32NT And Environment.OSVersion.Version.Major >= 10, 1, 0)
         dragcursor = Cursors.Hand
 
-        ' Until the default tile colours are set, clearing a tile gives it the tiles' own colours.
-        If readsetting("defaulttext", "") = "" Then WritePrivateProfileString("main", "defaulttext", ColorTranslator.ToOle(button1.Style.ForeColor.Resolve()).ToString("X6"), mainpath & "\settings.dat")
-        If readsetting("defaultback", "") = "" Then WritePrivateProfileString("main", "defaultback", ColorTranslator.ToOle(button1.Style.BackColor1.Resolve()).ToString("X6"), mainpath & "\settings.dat")
+        ' Until default tile colours are chosen, they are empty: the tiles' own colours (drawtile).
+        If readsetting("defaulttext", "none") = "none" Then WritePrivateProfileString("main", "defaulttext", "", mainpath & "\settings.dat")
+        If readsetting("defaultback", "none") = "none" Then WritePrivateProfileString("main", "defaultback", "", mainpath & "\settings.dat")
         Dim pagecolor As String = readsetting("defaultpagecolor", ColorTranslator.ToOle(BackColor).ToString("X6"))
         For page As Integer = 1 To 18
             pagenames(page) = readsetting("page" & page & "name", "Menu Page " & page)
@@ -246,6 +246,7 @@ Partial Public Class Form1
         End If
         tile.Style.BackColor2.Color = tile.Style.BackColor1.Color
         tile.Style.Alignment = If(menucenter(slot) = "yes", StringAlignment.Center, StringAlignment.Near)
+        tile.Style.BorderSide = eBorderSide.None
     End Sub
 
 End Class

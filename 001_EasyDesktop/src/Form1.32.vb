@@ -10,14 +10,12 @@ Partial Public Class Form1
     Private editing As Boolean
 
     ''' <summary>
-    ''' Gives tile n its pressed look: its colours a shade darker.
+    ''' Gives tile n its pressed look: the border in the tiles' pressed-border colour.
     ''' </summary>
     Friend Sub buttondown(ByVal n As Integer)
         On Error Resume Next
         drawtile(n)
-        Dim tile As PanelEx = MyPanel1.Controls("button" & n)
-        tile.Style.BackColor1.Color = ChangeColorShades(tile.Style.BackColor1.Resolve(), -0.25, True, True, True)
-        tile.Style.BackColor2.Color = tile.Style.BackColor1.Color
+        CType(MyPanel1.Controls("button" & n), PanelEx).Style.BorderSide = eBorderSide.All
     End Sub
 
     ''' <summary>

@@ -39,12 +39,10 @@ Public Class PowerTests
     End Sub
 
     ''' <summary>
-    ''' The tiles of the current page with the pressed look of buttondown (FindData's tiles have no
-    ''' colour of their own; a hidden one takes the page colour).
+    ''' The tiles of the current page with the pressed look of buttondown.
     ''' </summary>
     Private Shared Function Marked(ByVal f As Form1) As List(Of Integer)
-        Return OnUi(Function() Enumerable.Range(1, 72).Where(Function(n) Not StartTests.TileOf(f, n).Style.BackColor1.Color.IsEmpty AndAlso
-                                                                 StartTests.TileOf(f, n).Style.BackColor1.Color <> f.BackColor).ToList())
+        Return OnUi(Function() Enumerable.Range(1, 72).Where(Function(n) StartTests.TileOf(f, n).Style.BorderSide <> DevComponents.DotNetBar.eBorderSide.None).ToList())
     End Function
 
     Private Shared Function FindData() As String()

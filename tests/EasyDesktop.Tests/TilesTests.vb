@@ -135,7 +135,7 @@ Public Class TilesTests
         Assert.Equal("", ReadIni("page1.dat", "6", "title"))
         Assert.Equal({"Mover", ""}, OnUi(Function() {StartTests.TileOf(f, 9).Text, StartTests.TileOf(f, 6).Text}))
         ' The emptied tile keeps the tiles' own colours (a new data folder has no default colours yet).
-        Assert.Equal(OnUi(Function() StartTests.TileOf(f, 7).Style.BackColor1.Resolve().ToArgb()), OnUi(Function() StartTests.TileOf(f, 6).Style.BackColor1.Resolve().ToArgb()))
+        Assert.Equal(OnUi(Function() StartTests.TileOf(f, 7).Style.BackColor1.Color), OnUi(Function() StartTests.TileOf(f, 6).Style.BackColor1.Color))
 
         Shift(f, True)
         Try
@@ -207,20 +207,20 @@ Public Class TilesTests
     <Fact>
     Public Sub PressedTileLooksNormalAgainOnReleaseOrDragLeaveAndRightReleaseOpensItsMenu()
         Dim f = Start()
-        Dim back = Function(n As Integer) OnUi(Function() StartTests.TileOf(f, n).Style.BackColor1.Resolve().ToArgb())
-        Dim normal = back(5)
+        Dim pressed = Function(n As Integer) OnUi(Function() StartTests.TileOf(f, n).Style.BorderSide <> DevComponents.DotNetBar.eBorderSide.None)
+        Assert.False(pressed(5))
         Dim right As New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)
         Raise(StartTests.TileOf(f, 5), "OnMouseDown", right)
-        Assert.NotEqual(normal, back(5))
+        Assert.True(pressed(5))
         Raise(StartTests.TileOf(f, 5), "OnMouseUp", right)
-        Assert.Equal(normal, back(5))
+        Assert.False(pressed(5))
         Assert.True(OnUi(Function() f.ContextMenuStrip1.Visible))
         Assert.Equal(5, OnUi(Function() Global.EasyDesktop.Module1.editwhichbutton))
         OnUi(Sub() f.ContextMenuStrip1.Close())
 
         Raise(StartTests.TileOf(f, 6), "OnMouseDown", right)
-        Assert.NotEqual(normal, back(6))
+        Assert.True(pressed(6))
         Raise(StartTests.TileOf(f, 6), "OnDragLeave", EventArgs.Empty)
-        Assert.Equal(normal, back(6))
+        Assert.False(pressed(6))
     End Sub
 End Class
