@@ -1,84 +1,71 @@
 Partial Public Class Form1
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ''' <summary>
-    ''' Opens a folder of the Explore menu through the shell, as ButtonItem125 does. Kiosk mode
-    ''' bars it, as it bars ButtonItem121.
-    ''' </summary>
-    Private Sub openfolder(ByVal path As String)
-        On Error Resume Next
-        If kiosk = 1 Then Exit Sub
-        Dim res As New Process
-        With res
-            .StartInfo.UseShellExecute = True
-            .StartInfo.Arguments = ""
-            .StartInfo.FileName = path
-            .Start()
-        End With
-    End Sub
+    ' The Explore menu's folders go to the shell through runsystem (Form1.36.vb), which opens
+    ' nothing in kiosk mode, as ButtonItem121 does.
 
     ' This PC, Recycle Bin and Network have no folder path: the shell opens them by class id.
     Private Sub ButtonItem64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem64.Click
-        openfolder("shell:::{20D04FE0-3AEA-1069-A2D8-08002B30309D}")
+        runsystem("shell:::{20D04FE0-3AEA-1069-A2D8-08002B30309D}", "")
     End Sub
 
     Private Sub ButtonItem67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem67.Click
-        openfolder("shell:::{645FF040-5081-101B-9F08-00AA002F954E}")
+        runsystem("shell:::{645FF040-5081-101B-9F08-00AA002F954E}", "")
     End Sub
 
     Private Sub ButtonItem65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem65.Click
-        openfolder("shell:::{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}")
+        runsystem("shell:::{F02C1A0D-BE21-4350-88B0-7367FC96EF3C}", "")
     End Sub
 
     ' The All Users start menu, as ButtonItem121 opens the current user's.
     Private Sub ButtonItem97_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem97.Click
         Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu)
         If System.IO.Directory.Exists(path & "\Programs") Then path = path & "\Programs"
-        openfolder(path)
+        runsystem(path, "")
     End Sub
 
     Private Sub ButtonItem129_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem129.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Downloads")
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\Downloads", "")
     End Sub
 
     Private Sub ButtonItem70_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem70.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "")
     End Sub
 
     Private Sub ButtonItem63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem63.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "")
     End Sub
 
     Private Sub ButtonItem28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem28.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), "")
     End Sub
 
     Private Sub ButtonItem62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem62.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures), "")
     End Sub
 
     Private Sub ButtonItem66_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem66.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.Favorites))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.Favorites), "")
     End Sub
 
     Private Sub ButtonItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem27.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyVideos))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.MyVideos), "")
     End Sub
 
     Private Sub ButtonItem69_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem69.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.Startup))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.Startup), "")
     End Sub
 
     Private Sub ButtonItem68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem68.Click
-        openfolder(System.Environment.GetEnvironmentVariable("TEMP"))
+        runsystem(System.Environment.GetEnvironmentVariable("TEMP"), "")
     End Sub
 
     Private Sub ButtonItem170_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem170.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "")
     End Sub
 
     Private Sub ButtonItem171_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem171.Click
-        openfolder(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
+        runsystem(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "")
     End Sub
 
     ''' <summary>
@@ -86,6 +73,6 @@ Partial Public Class Form1
     ''' names them.
     ''' </summary>
     Private Sub ButtonItem71_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem71.Click, ButtonItem72.Click, ButtonItem73.Click, ButtonItem74.Click, ButtonItem75.Click, ButtonItem76.Click, ButtonItem77.Click, ButtonItem78.Click, ButtonItem79.Click, ButtonItem80.Click, ButtonItem81.Click, ButtonItem82.Click, ButtonItem83.Click, ButtonItem84.Click, ButtonItem85.Click, ButtonItem86.Click, ButtonItem87.Click, ButtonItem88.Click, ButtonItem89.Click, ButtonItem90.Click, ButtonItem91.Click, ButtonItem92.Click, ButtonItem93.Click, ButtonItem94.Click, ButtonItem95.Click, ButtonItem96.Click
-        openfolder(Chr(Asc("A") + Val(Mid(sender.Name, 11)) - 71) & ":\")
+        runsystem(Chr(Asc("A") + Val(Mid(sender.Name, 11)) - 71) & ":\", "")
     End Sub
 End Class
