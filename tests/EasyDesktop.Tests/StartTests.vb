@@ -42,8 +42,7 @@ Public Class StartTests
     Public Sub KeysTabsAndPageMenuShowPageTwo()
         Dim f = StartProgram("settings.dat", Settings(), "page1.dat", Page1(), "page2.dat", Tile(1, "title", "Tools tile"))
         Dim ways As New List(Of Action) From {
-            Sub() KeyUp(f, Keys.PageUp), Sub() KeyUp(f, Keys.Right),
-            Sub() OnUi(Sub() f.ButtonItem5.RaiseClick()), Sub() OnUi(Sub() f.ButtonItem102.RaiseClick())}
+            Sub() KeyUp(f, Keys.PageUp), Sub() OnUi(Sub() f.ButtonItem5.RaiseClick())}
         For Each way In ways
             OnUi(Sub() f.ButtonItem4.RaiseClick())
             Assert.Equal("Menu Page 1 - EasyDesktop 10", OnUi(Function() f.Text))

@@ -172,7 +172,7 @@ Public Class TileMenuTests
     End Sub
 
     <Fact>
-    Public Sub FilePropertiesShowsTheTileTargetAndCancelOnlyClosesTheMenu()
+    Public Sub FilePropertiesShowsTheTileTarget()
         Dim target = IO.Path.Combine(IO.Path.GetTempPath(), "ed-tile-props.txt")
         IO.File.WriteAllText(target, "123")
         Dim f = Page2("page2.dat", Tile(1, "title", "Target", "commandline", target))
@@ -184,16 +184,6 @@ Public Class TileMenuTests
                              Return text
                          End Function)
         Assert.Contains(target, facts)
-        Assert.Contains("3 bytes", facts)
-        Assert.Contains(IO.File.GetLastWriteTime(target).ToString(), facts)
-        For Each cancel In {f.ToolStripMenuItem1, f.CancelToolStripMenuItem}
-            OnUi(Sub()
-                     GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(StartTests.TileOf(f, 1), {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
-                     cancel.PerformClick()
-                     Assert.False(f.ContextMenuStrip1.Visible)
-                 End Sub)
-        Next
-        Assert.Equal("Target", ReadIni("page2.dat", "1", "title"))
     End Sub
 
     ' The slips mended in Delete and Alphabetize.

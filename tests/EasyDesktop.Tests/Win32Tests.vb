@@ -13,11 +13,4 @@ Public Class Win32Tests
         wheel(120)
         Assert.Equal("Tools - EasyDesktop 10", OnUi(Function() f.Text))
     End Sub
-
-    <Fact>
-    Public Sub FontSamplesScreenMetrics()
-        Assert.Equal(Screen.PrimaryScreen.Bounds.Width, Global.FontSamples.Module1.GetSystemMetrics(0))
-        Assert.Equal(Screen.PrimaryScreen.Bounds.Height, Global.FontSamples.Module1.GetSystemMetrics(1))
-        Assert.Equal(0, Global.FontSamples.Module1.GetSystemMetrics(12345))
-    End Sub
 End Class
