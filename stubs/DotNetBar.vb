@@ -330,8 +330,8 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Function CreateView() As ToolStripItem
             Dim mi As New ToolStripMenuItem() With {.ImageScaling = ToolStripItemImageScaling.None}
             AddHandler mi.Click, Sub()
-                                     ' A bar button that opens its menu on click also raises Click.
-                                     If SubItems.Count = 0 OrElse (Parent Is Nothing AndAlso AutoExpandOnClick) Then RaiseClick()
+                                     ' An item in a drop-down, and a bar button that opens its menu on click, raise Click with sub-items too.
+                                     If SubItems.Count = 0 OrElse Parent IsNot Nothing OrElse AutoExpandOnClick Then RaiseClick()
                                  End Sub
             AddHandler mi.DropDownOpening, Sub() RaisePopupOpen()
             AddHandler mi.DropDownClosed, Sub() RaisePopupClose()
@@ -512,7 +512,9 @@ Namespace DevComponents.DotNetBar
         Public Property TextPosition As eMicroChartTextPosition
 
         Protected Overrides Function CreateView() As ToolStripItem
-            Return New ToolStripMenuItem() With {.ImageScaling = ToolStripItemImageScaling.None}
+            Dim mi As New ToolStripMenuItem() With {.ImageScaling = ToolStripItemImageScaling.None}
+            AddHandler mi.Click, Sub() RaiseClick()
+            Return mi
         End Function
 
         Protected Friend Overrides Sub UpdateView()

@@ -155,7 +155,7 @@ Namespace NativeStandIns
                     For Each line As String In lines
                         sb.Append(line).Append(vbCrLf)
                     Next
-                    File.WriteAllText(full, sb.ToString(), Encoding.Default)
+                    File.WriteAllBytes(full, Encoding.Default.GetBytes(sb.ToString()))
                     Dim fi As New FileInfo(full)
                     ini.Stamp = fi.LastWriteTimeUtc
                     ini.Size = fi.Length
@@ -207,8 +207,10 @@ Namespace NativeStandIns
             Return If(f Is Nothing, IntPtr.Zero, f.Handle)
         End Function
 
+        ' The active form of this program, or no window when another program's window is in front.
         Public Function GetForegroundWindow() As IntPtr
-            Return GetActiveWindow()
+            Dim f As Form = Form.ActiveForm
+            Return If(f Is Nothing OrElse Not f.Visible OrElse f.WindowState = FormWindowState.Minimized, IntPtr.Zero, f.Handle)
         End Function
 
         Public Function SetForegroundWindow(ByVal hwnd As Integer) As Integer
@@ -325,8 +327,20 @@ Namespace NativeStandIns
             Return 0
         End Function
 
-        ' Synthetic system keys (Win+M, Win+Tab) belong to the desktop: nothing is sent.
+        Private ReadOnly heldkeys As New HashSet(Of Integer)
+
+        ' Synthetic keys belong to the desktop; of them only Win+M (Show desktop) acts here: it minimises this program's forms.
         Public Function keybd_event(ByVal bVk As Integer, ByVal bScan As Integer, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer) As Boolean
+            If (dwFlags And 2) <> 0 Then
+                heldkeys.Remove(bVk)
+            Else
+                heldkeys.Add(bVk)
+                If bVk = Asc("M") AndAlso heldkeys.Contains(&H5B) Then
+                    For Each f As Form In Application.OpenForms
+                        f.WindowState = FormWindowState.Minimized
+                    Next
+                End If
+            End If
             Return True
         End Function
     End Module

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's one input box. It reads dialogtitle, dialogcaption, dialogtext and
-''' dialogpassword (1 masks the entry), and gives back dialogtext, with dialogcancelled = 1 on Cancel.
+''' dialogpassword (1 masks the entry), and gives back dialogtext, with dialogcancelled = 1 on Cancel or any close but OK.
 ''' </summary>
 Public Class Dialog1
 
@@ -23,6 +23,10 @@ Public Class Dialog1
         dialogcancelled = 1
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    Private Sub Dialog1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then dialogcancelled = 1
     End Sub
 
 End Class

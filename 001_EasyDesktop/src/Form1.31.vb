@@ -41,7 +41,8 @@ Partial Public Class Form1
         mainpath2 = Application.StartupPath
         IO.Directory.CreateDirectory(mainpath)
         IO.Directory.CreateDirectory(mainpath & "\links")
-        iswindows10 = If(Environment.OSVersion.Platform = PlatformID.Win32NT And Environment.OSVersion.Version.Major >= 10, 1, 0)
+        ' Windows 10 and 11 tell a program without a manifest 6.2; the registry holds the real major version.
+        iswindows10 = If(Val(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion", "CurrentMajorVersionNumber", 0)) >= 10, 1, 0)
         dragcursor = Cursors.Hand
 
         ' Until default tile colours are chosen, they are empty: the tiles' own colours (drawtile).
@@ -52,6 +53,8 @@ Partial Public Class Form1
             pagenames(page) = readsetting("page" & page & "name", "Menu Page " & page)
             pagepasswords(page) = readsetting("page" & page & "password", "")
             pagescolors(page) = readsetting("page" & page & "color", pagecolor)
+            ' Every page has its file, empty until the page is edited (Swap Page copies them).
+            If Not IO.File.Exists(mainpath & "\page" & page & ".dat") Then IO.File.WriteAllText(mainpath & "\page" & page & ".dat", "")
             pagemenuitems()(page).Text = pagenames(page)
             pagetabs()(page).Tooltip = pagenames(page)
         Next
@@ -143,7 +146,12 @@ Partial Public Class Form1
             Dim answer As String = getpagepassword()
             If dialogcancelled = 1 Or answer <> pagepasswords(page) Then
                 If dialogcancelled = 0 Then MsgBox("Invalid password entered.", MsgBoxStyle.Critical, "EasyDesktop")
-                If shownpage > 0 Then currentpage = shownpage
+                If shownpage > 0 Then
+                    currentpage = shownpage
+                ElseIf page <> 1 Then
+                    ' Nothing is shown yet (the start page was refused): page 1 instead.
+                    showpage(1)
+                End If
                 Exit Sub
             End If
         End If

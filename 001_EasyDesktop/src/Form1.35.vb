@@ -151,6 +151,7 @@ Partial Public Class Form1
             If readsetting("page" & page & "color", "") = "" Then pagescolors(page) = readsetting("defaultpagecolor", "")
         Next
         BackColor = ColorTranslator.FromOle(HexToLong(pagescolors(currentpage)))
+        drawmenu()
     End Sub
 
     'Restore Default Colors: empty tile colours are the tiles' own scheme colours (drawtile); the
@@ -175,20 +176,12 @@ Partial Public Class Form1
 
     'Check for Update
     Private Sub ButtonItem29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem29.Click
-        On Error Resume Next
-        Dim pp As New System.Diagnostics.Process()
-        pp.StartInfo.UseShellExecute = True
-        pp.StartInfo.FileName = "https://www.vendor.example/update"
-        pp.Start()
+        runsystem("https://www.vendor.example", "")
     End Sub
 
     'EasyDesktop Help
     Private Sub ButtonItem117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem117.Click
-        On Error Resume Next
-        Dim pp As New System.Diagnostics.Process()
-        pp.StartInfo.UseShellExecute = True
-        pp.StartInfo.FileName = "https://www.vendor.example/help"
-        pp.Start()
+        runsystem("https://www.vendor.example", "")
     End Sub
 
     ''' <summary>

@@ -87,6 +87,7 @@ Partial Public Class Form1
 		End If
 
 		Me.Cursor = Cursors.WaitCursor
+		sorting = 1
 		' The insert shift sets this to 1, while a drag reorder sets it to 0.
 		createcache = 1
 		' Shift from the gap backwards so each slot is copied onward before it is overwritten.
@@ -127,6 +128,7 @@ Partial Public Class Form1
 		FileClose(1)
 
 		drawmenu()
+		sorting = 0
 		Me.Cursor = Cursors.Default
 
 	End Sub

@@ -54,6 +54,13 @@ Public Class Preferences
             If p.PropertyType Is GetType(Boolean) Then value = If(value, "yes", "no")
             WritePrivateProfileString("main", keyof(p.Name), CStr(value), mainpath & "\settings.dat")
         Next
+        ' Load at Windows startup: the program's shortcut in the user's Startup folder.
+        Dim startupfolder As String = CreateObject("WScript.Shell").SpecialFolders("Startup")
+        If props.loadatstart Then
+            CreateShortcut(startupfolder & "\EasyDesktop.lnk", Application.ExecutablePath, mainpath2, "", "EasyDesktop")
+        Else
+            IO.File.Delete(startupfolder & "\EasyDesktop.lnk")
+        End If
         Form1.applysettings()
     End Sub
 

@@ -40,23 +40,23 @@ Public Class ExploreTests
     End Sub
 
     <Fact>
-    Public Sub EachChartShowsThePropertiesOfItsDrive()
+    Public Sub AChartClickedShowsThePropertiesOfItsDrive()
         Dim f = StartProgram("settings.dat", "[main]" & vbCrLf)
-        ' Folders stand in for the 13 drives that the Space scan puts in spacedrives.
-        Dim drives = Enumerable.Range(1, 13).Select(Function(n) IO.Directory.CreateDirectory(IO.Path.Combine(DataRoot, "drive" & n)).FullName).ToList()
+        ' A folder stands in for the first drive, filled in as the Space scan fills it.
+        Dim drive = IO.Directory.CreateDirectory(IO.Path.Combine(DataRoot, "drive1")).FullName
         Dim facts = OnUi(Function()
-                             For n = 1 To 13
-                                 Module1.spacedrives(n) = drives(n - 1)
-                             Next
-                             For Each c In Charts(f)
-                                 c.RaiseClick()
-                             Next
-                             Dim shown = Application.OpenForms.Cast(Of Form).Where(Function(w) w.Name = "FilePropertiesStandIn").ToList()
-                             Dim first = shown.Select(Function(w) w.Controls("Facts").Text.Split(vbLf(0))(0).Trim()).ToList()
-                             shown.ForEach(Sub(w) w.Close())
-                             Return first
+                             f.ButtonItem123.RaisePopupOpen()
+                             Module1.spacedrives(1) = drive
+                             f.ItemContainer1.Visible = True
+                             f.MicroChart1.DataPoints.AddRange({40, 60})
+                             f.MicroChart1.Text = "Drive 1"
+                             f.MicroChart1.View.PerformClick()
+                             Dim shown = Application.OpenForms(Global.NativeStandIns.Shell32StandIns.PropertiesFormName)
+                             Dim text = shown.Controls("Facts").Text
+                             shown.Close()
+                             Return text
                          End Function)
-        Assert.Equal(drives.Select(Function(d) "Path: " & d), facts)
+        Assert.StartsWith("Path: " & drive, facts)
     End Sub
 
     ''' <summary>

@@ -57,6 +57,14 @@ Public Class PageTests
 
         ExpectDialog1("pw")
         Click(f.ButtonItem5)
+        ' The box closed by its window (not OK, not Cancel) leaves the password as it was.
+        Expect(Function(box)
+                   box.Close()
+                   Return True
+               End Function)
+        Click(f.ButtonItem33)
+        Assert.Equal("pw", ReadIni("settings.dat", "main", "page2password"))
+        Assert.Equal("pw", OnUi(Function() Global.EasyDesktop.Module1.pagepasswords(2)))
         ExpectDialog1("")
         Click(f.ButtonItem33)
         Assert.Equal("", ReadIni("settings.dat", "main", "page2password"))
@@ -81,6 +89,13 @@ Public Class PageTests
         Click(f.ButtonItem8)
         Assert.Equal("Two", TileText(f, 1))
         Assert.Equal(ColorTranslator.FromOle(&HFF8080).ToArgb(), OnUi(Function() f.BackColor.ToArgb()))
+
+        ' Page 6 was never written: its empty page file comes here, these tiles go there.
+        ExpectDialog1("6")
+        ExpectMessage(DialogResult.Yes)
+        Click(f.ButtonItem138)
+        Assert.Equal({"", "Two"}, {ReadIni("page5.dat", "1", "title"), ReadIni("page6.dat", "1", "title")})
+        Assert.Equal("", TileText(f, 1))
     End Sub
 
     <Fact>

@@ -4,10 +4,11 @@ Public Class PanelTests
     <Fact>
     Public Sub PanelItemsHandTheirPageOrToolToTheShell()
         Dim f = StartProgram("settings.dat", "[main]" & vbCrLf)
+        ' Clicked in the Panel menu as a user does; System (ButtonItem130) also opens its own submenu.
         Dim lines = PowerTests.Started({"control.exe", "ms-settings:", "ms-settings:display", "compmgmt.msc", "explorer.exe", "regedit.exe"}, 6,
             Sub() OnUi(Sub()
                            For Each item In {f.ButtonItem25, f.ButtonItem49, f.ButtonItem128, f.ButtonItem130, f.ButtonItem177, f.ButtonItem99}
-                               item.RaiseClick()
+                               item.View.PerformClick()
                            Next
                        End Sub))
         Assert.Equal(PowerTests.Sorted("control.exe", "control.exe ncpa.cpl", "ms-settings:", "ms-settings:display", "compmgmt.msc",
@@ -33,9 +34,10 @@ Public Class PanelTests
     Public Sub KioskModeBarsSystemItemsAndHidesWindowsSearch()
         Dim f = StartProgram("settings.dat", "[main]" & vbCrLf & "locked=yes" & vbCrLf & "kioskmode=yes" & vbCrLf)
         Assert.Equal(1, OnUi(Function() Global.EasyDesktop.Module1.kiosk))
-        Assert.Empty(PowerTests.Started({"compmgmt.msc", "shutdown.exe", "search-ms:", "mailto:"}, 0,
+        Dim help = "https://www.vendor.example"
+        Assert.Empty(PowerTests.Started({"compmgmt.msc", "shutdown.exe", "search-ms:", "mailto:", help}, 0,
             Sub() OnUi(Sub()
-                           For Each item In {f.ButtonItem177, f.ButtonItem21, f.ButtonItem36, f.ButtonItem16}
+                           For Each item In {f.ButtonItem177, f.ButtonItem21, f.ButtonItem36, f.ButtonItem16, f.ButtonItem117, f.ButtonItem29}
                                item.RaiseClick()
                            Next
                        End Sub)))
@@ -44,5 +46,10 @@ Public Class PanelTests
         OnUi(Sub() Global.EasyDesktop.Module1.kiosk = 0)
         OnUi(Sub() f.ButtonItem3.RaisePopupOpen())
         Assert.True(OnUi(Function() f.ButtonItem36.Visible))
+        ' Help and Check for Update open the program's address.
+        Assert.Equal({help, help}, PowerTests.Started({help}, 2, Sub() OnUi(Sub()
+                                                                            f.ButtonItem117.RaiseClick()
+                                                                            f.ButtonItem29.RaiseClick()
+                                                                        End Sub)))
     End Sub
 End Class

@@ -69,6 +69,19 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub LoadAtStartupMakesAndRemovesTheStartupShortcut()
+        Dim f = StartProgram("settings.dat", "[main]" & vbCrLf)
+        ' Mono has no Startup folder: the desktop's autostart folder in XDG_CONFIG_HOME stands for it.
+        Dim link = Path.Combine(DataRoot, "autostart", "EasyDesktop.lnk")
+        ExpectPreferences(Sub(p) p.loadatstart = True, True)
+        OnUi(Sub() f.ButtonItem100.RaiseClick())
+        Assert.Contains("TargetPath=" & OnUi(Function() Application.ExecutablePath), File.ReadAllLines(link))
+        ExpectPreferences(Sub(p) p.loadatstart = False, True)
+        OnUi(Sub() f.ButtonItem100.RaiseClick())
+        Assert.False(File.Exists(link))
+    End Sub
+
+    <Fact>
     Public Sub LockWithPasswordHidesSetupAndUnlocksOnlyWithIt()
         Dim f = StartProgram("settings.dat", "[main]" & vbCrLf & "kioskmode=yes" & vbCrLf & "kioskmessage=Ask at the desk" & vbCrLf)
         Dim asked As New List(Of String)

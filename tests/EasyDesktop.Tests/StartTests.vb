@@ -73,6 +73,16 @@ Public Class StartTests
         ExpectDialog1("secret")
         OnUi(Sub() f.ButtonItem6.RaiseClick())
         Assert.Equal("Menu Page 3 - EasyDesktop 10", OnUi(Function() f.Text))
+
+        ' Page 3 is now the remembered start page: refused at start, page 1 shows and its tiles answer.
+        IO.File.WriteAllText(IO.Path.Combine(DataPath, "page3.dat"), Tile(1, "title", "To page 2", "commandline", "Page 2"))
+        ExpectDialog1("wrong")
+        ExpectMessage(DialogResult.OK)
+        f = Restart()
+        Assert.Equal("Menu Page 1 - EasyDesktop 10", OnUi(Function() f.Text))
+        Assert.Equal("Mail", OnUi(Function() TileOf(f, 1).Text))
+        TilesTests.Click(f, 1)
+        Assert.Equal("Menu Page 1 - EasyDesktop 10", OnUi(Function() f.Text))
         Assert.Equal(0, PendingAnswers())
     End Sub
 

@@ -147,19 +147,19 @@ Public Class TileMenuTests
 
     <Fact>
     Public Sub InsertAndDeleteMoveTheTilesBelow()
-        Dim f = Page2("page2.dat", Tile(1, "title", "A", "commandline", "a.exe") & Tile(2, "title", "B", "commandline", "b.exe"))
+        Dim f = Page2("page2.dat", Tile(1, "title", "A", "commandline", "a.exe") & Tile(2, "title", "B", "commandline", "b.exe", "password", "pw") & Tile(3, "title", "C"))
         Choose(f, 1, f.InsertButtonToolStripMenuItem)
-        Assert.Equal(",A,B", IniTitles("page2.dat", 1, 2, 3))
-        Assert.Equal("b.exe", ReadIni("page2.dat", "3", "commandline"))
-        Assert.Equal(",A,B", Titles(f, 1, 2, 3))
+        Assert.Equal(",A,B,C", IniTitles("page2.dat", 1, 2, 3, 4))
+        Assert.Equal({"b.exe", "pw"}, {ReadIni("page2.dat", "3", "commandline"), ReadIni("page2.dat", "3", "password")})
+        Assert.Equal(",A,B,C", Titles(f, 1, 2, 3, 4))
         Dim asked As New List(Of String)
         ExpectMessage(DialogResult.Yes, asked)
         Choose(f, 1, f.ClearDeleteButtonToolStripMenuItem)
         Assert.Single(asked)
-        Assert.Equal("A,B,", IniTitles("page2.dat", 1, 2, 3))
+        Assert.Equal("A,B,C,", IniTitles("page2.dat", 1, 2, 3, 4))
         Assert.Equal("b.exe", ReadIni("page2.dat", "2", "commandline"))
-        Assert.Equal("A,B,", Titles(f, 1, 2, 3))
-        Assert.Equal({"A", "B", ""}, Cache("title.dat").Skip(73).Take(3).ToArray())
+        Assert.Equal("A,B,C,", Titles(f, 1, 2, 3, 4))
+        Assert.Equal({"A", "B", "C", ""}, Cache("title.dat").Skip(73).Take(4).ToArray())
     End Sub
 
     <Fact>

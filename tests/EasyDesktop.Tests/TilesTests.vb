@@ -37,7 +37,7 @@ Public Class TilesTests
     End Sub
 
     ''' <summary>A click on tile n: the drag it starts carries the tile's slot number and ends on the tile.</summary>
-    Private Shared Sub Click(ByVal f As Form1, ByVal n As Integer)
+    Friend Shared Sub Click(ByVal f As Form1, ByVal n As Integer)
         Drop(f, n, New DataObject(DataFormats.Text, CStr(n)))
     End Sub
 

@@ -35,18 +35,38 @@ Public Class TrayTests
         Assert.Equal(FontFamily.Families.Select(Function(ff) ff.Name & "|" & ff.Name), samples)
     End Sub
 
+    ''' <summary>
+    ''' On a desktop (a window manager, openbox) with another program's window (xmessage) in front,
+    ''' the corner does nothing, brings this window back in front, or shows the desktop.
+    ''' </summary>
     <Fact>
-    Public Sub HotCornerBringsTheWindowBackUnlessDisabled()
-        For Each mode In {"Disabled", "EasyDesktop to front"}
-            Dim f = StartProgram("settings.dat", "[main]" & vbCrLf & "corners=" & mode & vbCrLf & "cornerdelay=1 second" & vbCrLf)
-            ' Without a window manager Mono keeps no minimized state: a hidden window is out of front too.
-            OnUi(Sub()
-                     f.Hide()
-                     Cursor.Position = New Point(0, 0)
-                 End Sub)
-            Pump(2500)
-            Assert.Equal(mode <> "Disabled", OnUi(Function() f.Visible))
-        Next
+    Public Sub HotCornerActsByItsMode()
+        Dim wm = Process.Start("openbox", "--sm-disable")
+        Try
+            For Each mode In {"Disabled", "EasyDesktop to front", "Show desktop"}
+                OnUi(Sub() Cursor.Position = New Point(640, 500))
+                Dim f = StartProgram("settings.dat", "[main]" & vbCrLf & "corners=" & mode & vbCrLf & "cornerdelay=1 second" & vbCrLf)
+                Dim other = Process.Start("xmessage", "-title other another program")
+                Try
+                    Pump(1000)
+                    Process.Start("xdotool", "search --name other windowactivate").WaitForExit()
+                    Dim until = DateTime.Now.AddSeconds(5)
+                    Do Until OnUi(Function() Form.ActiveForm Is Nothing) OrElse DateTime.Now > until
+                        Pump(100)
+                    Loop
+                    Assert.Null(OnUi(Function() Form.ActiveForm))
+                    OnUi(Sub() Cursor.Position = New Point(0, 0))
+                    Pump(2500)
+                    Assert.Equal(mode = "EasyDesktop to front", OnUi(Function() Form.ActiveForm Is f))
+                    Assert.Equal(mode = "Show desktop", OnUi(Function() f.WindowState = FormWindowState.Minimized))
+                Finally
+                    other.Kill()
+                End Try
+            Next
+        Finally
+            wm.Kill()
+            wm.WaitForExit()
+        End Try
     End Sub
 
     <Fact>
