@@ -94,30 +94,16 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sets the icon of the tile being edited to "21", the sprocket.
+    ''' Sets the icon of the tile being edited to "21", the sprocket, or "22", the alert sign.
     ''' </summary>
-    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
+    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click, ToolStripMenuItem21.Click
         On Error Resume Next
         currentitem = editwhichbutton + (currentpage - 1) * 72
-        icons(currentitem) = "21"
+        icons(currentitem) = If(sender Is ToolStripMenuItem20, "21", "22")
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary)
         FilePut(1, icons)
         FileClose(1)
-        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "21", mainpath & "\page" & currentpage & ".dat")
-        drawmenu()
-    End Sub
-
-    ''' <summary>
-    ''' Sets the icon of the tile being edited to "22", the alert sign.
-    ''' </summary>
-    Private Sub ToolStripMenuItem21_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem21.Click
-        On Error Resume Next
-        currentitem = editwhichbutton + (currentpage - 1) * 72
-        icons(currentitem) = "22"
-        FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary)
-        FilePut(1, icons)
-        FileClose(1)
-        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "22", mainpath & "\page" & currentpage & ".dat")
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", icons(currentitem), mainpath & "\page" & currentpage & ".dat")
         drawmenu()
     End Sub
 

@@ -174,13 +174,8 @@ Partial Public Class Form1
         button72_Resize(Me, EventArgs.Empty)
     End Sub
 
-    'Check for Update
-    Private Sub ButtonItem29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem29.Click
-        runsystem("https://www.vendor.example", "")
-    End Sub
-
-    'EasyDesktop Help
-    Private Sub ButtonItem117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem117.Click
+    'EasyDesktop Help and Check for Update: the program's address
+    Private Sub ButtonItem117_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem117.Click, ButtonItem29.Click
         runsystem("https://www.vendor.example", "")
     End Sub
 

@@ -15,13 +15,8 @@ Partial Public Class Form1
         runsystem("ms-settings:", "")
     End Sub
 
-    'System
-    Private Sub ButtonItem130_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem130.Click
-        runsystem("ms-settings:display", "")
-    End Sub
-
-    'Display
-    Private Sub ButtonItem42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem42.Click
+    'System, and its Display
+    Private Sub ButtonItem130_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem130.Click, ButtonItem42.Click
         runsystem("ms-settings:display", "")
     End Sub
 
@@ -139,13 +134,8 @@ Partial Public Class Form1
         runsystem("control.exe", "/name Microsoft.NetworkAndSharingCenter")
     End Sub
 
-    'Update & Security
-    Private Sub ButtonItem149_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem149.Click
-        runsystem("ms-settings:windowsupdate", "")
-    End Sub
-
-    'Windows Update
-    Private Sub ButtonItem59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem59.Click
+    'Update & Security, and its Windows Update
+    Private Sub ButtonItem149_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem149.Click, ButtonItem59.Click
         runsystem("ms-settings:windowsupdate", "")
     End Sub
 
@@ -179,13 +169,8 @@ Partial Public Class Form1
         runsystem("control.exe", "firewall.cpl")
     End Sub
 
-    'Apps
-    Private Sub ButtonItem153_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem153.Click
-        runsystem("ms-settings:appsfeatures", "")
-    End Sub
-
-    'Apps & Features
-    Private Sub ButtonItem154_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem154.Click
+    'Apps, and its Apps & Features
+    Private Sub ButtonItem153_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem153.Click, ButtonItem154.Click
         runsystem("ms-settings:appsfeatures", "")
     End Sub
 
@@ -204,13 +189,8 @@ Partial Public Class Form1
         runsystem("control.exe", "appwiz.cpl")
     End Sub
 
-    'Accounts
-    Private Sub ButtonItem156_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem156.Click
-        runsystem("ms-settings:yourinfo", "")
-    End Sub
-
-    'Your Info
-    Private Sub ButtonItem164_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem164.Click
+    'Accounts, and its Your Info
+    Private Sub ButtonItem156_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem156.Click, ButtonItem164.Click
         runsystem("ms-settings:yourinfo", "")
     End Sub
 
