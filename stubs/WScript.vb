@@ -1,19 +1,8 @@
-' Stand-in for the Windows Script Host's WScript.Shell COM object, which Mono cannot create: the Startup folder
-' and shortcut files, written as plain "name=value" text (not the binary .lnk format). CreateObject stands in
-' for the VB runtime's, which has no COM under Mono: it makes the class of this folder whose ProgId fits.
+' Stand-in for the Windows Script Host's WScript.Shell COM object: the Startup folder and shortcut files, written
+' as plain "name=value" text (not the binary .lnk format). The VB runtime's CreateObject finds WshShell by its ProgId.
 Option Strict Off
 Imports System.IO
 Imports System.Runtime.InteropServices
-
-Public Module WScriptStandIns
-    Public Function CreateObject(ByVal ProgId As String, Optional ByVal ServerName As String = "") As Object
-        For Each t In GetType(WScriptStandIns).Assembly.GetTypes()
-            Dim id = CType(Attribute.GetCustomAttribute(t, GetType(ProgIdAttribute)), ProgIdAttribute)
-            If id IsNot Nothing AndAlso String.Equals(id.Value, ProgId, StringComparison.OrdinalIgnoreCase) Then Return Activator.CreateInstance(t)
-        Next
-        Return Microsoft.VisualBasic.Interaction.CreateObject(ProgId, ServerName)
-    End Function
-End Module
 
 Namespace NativeStandIns
 
