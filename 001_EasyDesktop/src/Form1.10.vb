@@ -7,9 +7,9 @@ Partial Public Class Form1
     ''' and carries its item number; any other data is handled as files from the shell.
     ''' </summary>
     Private Sub button24_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button24.DragDrop
-        ' Any runtime error sends execution to the next statement, so a failing step does not end
-        ' the handler. The later steps still run with whatever values were set before the error.
-        On Error Resume Next
+        ' Any runtime error sends execution to DropFailed, which ends the handler, so no later
+        ' step runs with values left over from before the error.
+        On Error GoTo DropFailed
         ' buttonup runs first on every drop, whether it ends in a launch, a move or a file drop.
         Call buttonup(24)
         ' Queued window messages are processed here, after buttonup and before the launch, move or
@@ -68,13 +68,15 @@ Partial Public Class Form1
             droppingon = 24
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 25; the item number is 25 + start, e.g. 97 on
     ''' page 2.
     ''' </summary>
     Private Sub button25_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button25.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(25)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -115,13 +117,15 @@ Partial Public Class Form1
             droppingon = 25
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 26; the item number is 26 + start, e.g. 170 on
     ''' page 3.
     ''' </summary>
     Private Sub button26_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button26.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(26)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -158,13 +162,15 @@ Partial Public Class Form1
             droppingon = 26
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 27; the item number is 27 + start, e.g. 243 on
     ''' page 4.
     ''' </summary>
     Private Sub button27_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button27.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(27)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -201,13 +207,15 @@ Partial Public Class Form1
             droppingon = 27
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 28; the item number is 28 + start, e.g. 316 on
     ''' page 5.
     ''' </summary>
     Private Sub button28_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button28.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(28)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -244,13 +252,15 @@ Partial Public Class Form1
             droppingon = 28
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 29; the item number is 29 + start, e.g. 389 on
     ''' page 6.
     ''' </summary>
     Private Sub button29_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button29.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(29)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -287,13 +297,15 @@ Partial Public Class Form1
             droppingon = 29
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 30; the item number is 30 + start, e.g. 462 on
     ''' page 7.
     ''' </summary>
     Private Sub button30_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button30.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(30)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -330,13 +342,15 @@ Partial Public Class Form1
             droppingon = 30
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 31; the item number is 31 + start, e.g. 535 on
     ''' page 8.
     ''' </summary>
     Private Sub button31_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button31.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(31)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -373,13 +387,15 @@ Partial Public Class Form1
             droppingon = 31
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 32; the item number is 32 + start, e.g. 608 on
     ''' page 9.
     ''' </summary>
     Private Sub button32_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button32.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(32)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -416,13 +432,15 @@ Partial Public Class Form1
             droppingon = 32
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 33; the item number is 33 + start, e.g. 681 on
     ''' page 10.
     ''' </summary>
     Private Sub button33_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button33.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(33)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -459,13 +477,15 @@ Partial Public Class Form1
             droppingon = 33
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 34; the item number is 34 + start, e.g. 1258 on
     ''' page 18.
     ''' </summary>
     Private Sub button34_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button34.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(34)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -502,13 +522,15 @@ Partial Public Class Form1
             droppingon = 34
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button24_DragDrop for button 35; the item number is 35 + start, e.g. 1259 on
     ''' page 18.
     ''' </summary>
     Private Sub button35_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button35.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Call buttonup(35)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -545,5 +567,7 @@ Partial Public Class Form1
             droppingon = 35
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 End Class
