@@ -10,9 +10,9 @@ Partial Public Class Form1
     ''' shortcuts.
     ''' </summary>
     Private Sub button48_DragDrop(sender As Object, e As DragEventArgs) Handles button48.DragDrop
-        ' Any runtime error in this handler is skipped and the next statement runs. A failing step
-        ' does not stop the launch, dropmenuitem or dofiledrop call that follows it.
-        On Error Resume Next
+        ' Any runtime error sends execution to DropFailed, which ends the handler, so no later
+        ' step runs with values left over from before the error.
+        On Error GoTo DropFailed
         buttonup(48)
         ' Queued window messages are processed here, after buttonup and before the drop is acted
         ' on. Other event handlers may run at this point, and currentpage is read only afterwards.
@@ -72,13 +72,15 @@ Partial Public Class Form1
             droppingon = 48
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop, with 49 as the button number. The slot is 49 plus the page
     ''' offset, and droppingon is 49.
     ''' </summary>
     Private Sub button49_DragDrop(sender As Object, e As DragEventArgs) Handles button49.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(49)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -115,12 +117,14 @@ Partial Public Class Form1
             droppingon = 49
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 50: the slot is 50 plus the page offset.
     ''' </summary>
     Private Sub button50_DragDrop(sender As Object, e As DragEventArgs) Handles button50.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(50)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -157,12 +161,14 @@ Partial Public Class Form1
             droppingon = 50
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 51: the slot is 51 plus the page offset.
     ''' </summary>
     Private Sub button51_DragDrop(sender As Object, e As DragEventArgs) Handles button51.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(51)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -199,12 +205,14 @@ Partial Public Class Form1
             droppingon = 51
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 52: the slot is 52 plus the page offset.
     ''' </summary>
     Private Sub button52_DragDrop(sender As Object, e As DragEventArgs) Handles button52.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(52)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -241,6 +249,8 @@ Partial Public Class Form1
             droppingon = 52
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     Private Sub button53_ControlAdded(sender As Object, e As ControlEventArgs) Handles button53.ControlAdded
 
@@ -249,7 +259,7 @@ Partial Public Class Form1
     ''' Same steps as button48_DragDrop for button 53: the slot is 53 plus the page offset.
     ''' </summary>
     Private Sub button53_DragDrop(sender As Object, e As DragEventArgs) Handles button53.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(53)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -286,12 +296,14 @@ Partial Public Class Form1
             droppingon = 53
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 54: the slot is 54 plus the page offset.
     ''' </summary>
     Private Sub button54_DragDrop(sender As Object, e As DragEventArgs) Handles button54.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(54)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -328,12 +340,14 @@ Partial Public Class Form1
             droppingon = 54
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 55: the slot is 55 plus the page offset.
     ''' </summary>
     Private Sub button55_DragDrop(sender As Object, e As DragEventArgs) Handles button55.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(55)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -370,12 +384,14 @@ Partial Public Class Form1
             droppingon = 55
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 56: the slot is 56 plus the page offset.
     ''' </summary>
     Private Sub button56_DragDrop(sender As Object, e As DragEventArgs) Handles button56.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(56)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -412,12 +428,14 @@ Partial Public Class Form1
             droppingon = 56
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 57: the slot is 57 plus the page offset.
     ''' </summary>
     Private Sub button57_DragDrop(sender As Object, e As DragEventArgs) Handles button57.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(57)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -454,12 +472,14 @@ Partial Public Class Form1
             droppingon = 57
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same steps as button48_DragDrop for button 58: the slot is 58 plus the page offset.
     ''' </summary>
     Private Sub button58_DragDrop(sender As Object, e As DragEventArgs) Handles button58.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(58)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -496,6 +516,8 @@ Partial Public Class Form1
             droppingon = 58
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -503,7 +525,7 @@ Partial Public Class Form1
     ''' slot these handlers reach.
     ''' </summary>
     Private Sub button59_DragDrop(sender As Object, e As DragEventArgs) Handles button59.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(59)
         System.Windows.Forms.Application.DoEvents()
         Dim ofset As Integer
@@ -540,5 +562,7 @@ Partial Public Class Form1
             droppingon = 59
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 End Class
