@@ -152,7 +152,7 @@ Partial Public Class Form1
             If Format(72 + pagecalculated, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 72 + pagecalculated
                 Call launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 ' The source is a global item number and the target is this tile's global number.
                 ' dropmenuitem moves or reorders between the two.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
@@ -545,8 +545,8 @@ Partial Public Class Form1
         ' In forced full screen, any move snaps the form back to the working area's origin and
         ' size.
         If forcefullscreen = 1 Then
-            Me.Left = 0
-            Me.Top = 0
+            Me.Left = SystemInformation.WorkingArea.Left
+            Me.Top = SystemInformation.WorkingArea.Top
             Me.Width = SystemInformation.WorkingArea.Width
             Me.Height = SystemInformation.WorkingArea.Height
         End If
