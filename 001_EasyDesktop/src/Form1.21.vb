@@ -25,7 +25,7 @@ Partial Public Class Form1
         ' cursor.
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -40,7 +40,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -55,7 +55,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -70,7 +70,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -85,7 +85,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -100,7 +100,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -115,7 +115,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -130,7 +130,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -145,7 +145,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -160,7 +160,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -175,7 +175,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -190,7 +190,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -252,6 +252,7 @@ Partial Public Class Form1
         ' The arrays are written after rebuildcache runs, so whatever it changes is what gets
         ' saved.
         rebuildcache()
+        Err.Clear()
         ' Every file reuses file number 1, so each FileClose has to come before the next
         ' FileOpen.
         FileOpen(1, mainpath & "\" & "title.dat", OpenMode.Binary)
@@ -278,6 +279,7 @@ Partial Public Class Form1
         FileOpen(1, mainpath & "\" & "startups.dat", OpenMode.Binary)
         FilePut(1, startups)
         FileClose(1)
+        If Err.Number <> 0 Then MessageBox.Show("Some menu settings could not be saved.")
         ' The menu is redrawn only after every file has been written.
         drawmenu()
         Application.DoEvents()
