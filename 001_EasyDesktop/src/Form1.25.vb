@@ -23,10 +23,9 @@ Partial Public Class Form1
     ''' to icons, to icons.dat and to the page's settings file, and then the menu is redrawn.
     ''' </summary>
     Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
-        ' A failing step is skipped and the next one still runs, so a bad index, a failed open or
-        ' a failed profile write does not stop the others. The list, icons.dat and the page file
-        ' can then end up holding different icons for the same button.
-        On Error Resume Next
+        ' A failing step, such as a bad index, a failed open or a failed profile write, stops the
+        ' remaining steps. The file is closed, a message is shown and the menu is not redrawn.
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -235,6 +234,10 @@ Partial Public Class Form1
 
         ' The menu is redrawn only after the list and both files have been given the new icon.
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
