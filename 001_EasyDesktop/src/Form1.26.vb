@@ -215,6 +215,7 @@ Partial Public Class Form1
             End If
             ' File number 1 is reused for every file, so each FileClose must come before the next
             ' FileOpen on number 1.
+            Err.Clear()
             FileOpen(1, mainpath & "\title.dat", OpenMode.Binary)
             ' FilePut writes each whole array, so every page's entries are rewritten, not only the
             ' cleared range.
@@ -241,9 +242,11 @@ Partial Public Class Form1
             FileOpen(1, mainpath & "\hide.dat", OpenMode.Binary)
             FilePut(1, menuhide)
             FileClose(1)
+            Dim saveFailed As Boolean = Err.Number <> 0
             drawmenu()
             ' The wait cursor set above is restored only after every save and the redraw.
             Cursor = Cursors.Default
+            If saveFailed Then MsgBox("The menu page could not be saved.", vbExclamation, "EasyDesktop")
         End If
     End Sub
 
