@@ -42,8 +42,10 @@ Partial Public Class Form1
                 ' truncation.
                 bestsizecaptop = Int((button1.Height - t.Height) / 2)
                 bestsizecapbot = Int((button1.Height - t.Height) / 2)
+                t.Dispose()
                 Exit Do
             End If
+            t.Dispose()
             textsize = textsize + 1
             ' If no size up to 100 qualifies, bestsize and both margins stay 0.
             If textsize > 100 Then
@@ -66,11 +68,13 @@ Partial Public Class Form1
             Next
             ' Only the exact lower-case text "yes" selects overridesize. The margins still come
             ' from the fitted size, so they are not recomputed for an overridden font.
+            Dim oldfont As Font = ctl.Font
             If fontsizeoverride = "yes" Then
                 ctl.Font = New Font(ctl.Font.FontFamily, overridesize, ctl.Font.Style)
             Else
                 ctl.Font = New Font(ctl.Font.FontFamily, bestsize, ctl.Font.Style)
             End If
+            If Not oldfont Is ctl.Font AndAlso Not oldfont Is ctl.Parent.Font Then oldfont.Dispose()
             If globaltitleposition = 0 Then
                 ctl.Style.MarginTop = bestsizecaptop
                 ctl.Style.MarginBottom = bestsizecapbot
