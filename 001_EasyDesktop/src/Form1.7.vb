@@ -485,6 +485,7 @@ restorefiles:
                             ' Sends Win+Tab. Flag 2 on a keybd_event call releases the key.
                             keybd_event(VK_LWIN, 0, 0, 0)
                             keybd_event(VK_TAB, 0, 0, 0)
+                            keybd_event(VK_TAB, 0, 2, 0)
                             keybd_event(VK_LWIN, 0, 2, 0)
                             Exit Sub
                         Else
