@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Handles every keyboard shortcut of the launcher. The minus key restores the window, Home
     ''' jumps to page 1, and PageUp/Right and PageDown/Left step through pages 1 to 18 with
-    ''' wrap-around. Digits 1 to 4 put letters on one column, and a following letter A to Z launches
+    ''' wrap-around. Digits 1 to 4 put letters on one column, and a following letter A to R launches
     ''' an entry.
     ''' </summary>
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
@@ -166,7 +166,7 @@ Partial Public Class Form1
         ' codes below 65, so they always fall through to the column branches, even while the timer
         ' runs.
         If Timer1.Enabled = False Then
-        ElseIf CInt(e.KeyCode) > 64 And CInt(e.KeyCode) < 91 Then
+        ElseIf CInt(e.KeyCode) > 64 And CInt(e.KeyCode) < 83 Then
             ' Stopping the timer limits each digit press to one letter. Launching a second entry
             ' needs another digit key first.
             Timer1.Enabled = False
