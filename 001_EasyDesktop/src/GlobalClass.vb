@@ -11,7 +11,7 @@ Friend Class GlobalClass2
     ''' VB array bounds are upper indexes, so startuppages(18) has 19 slots. "Remember last" is at
     ''' 0, and pages "1" to "18" sit at the index equal to their number.
     ''' </summary>
-    Friend Shared startuppages(18) As String
+    Friend Shared startuppages() As String = New String() {"Remember last", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18"}
     ''' <summary>
     ''' 3 slots, returned by the converter for number 3.
     ''' </summary>
@@ -19,30 +19,30 @@ Friend Class GlobalClass2
     ''' <summary>
     ''' 11 slots, 0 to 10. Slot i holds a delay of i seconds, with slot 0 as "No delay".
     ''' </summary>
-    Friend Shared macrodelays(10) As String
+    Friend Shared macrodelays() As String = New String() {"No delay", "1 second", "2 seconds", "3 seconds", "4 seconds", "5 seconds", "6 seconds", "7 seconds", "8 seconds", "9 seconds", "10 seconds"}
     ''' <summary>
     ''' 6 slots, one for each power button action; slot 0, "Power menu", is the default.
     ''' </summary>
-    Friend Shared shutdowns(5) As String
+    Friend Shared shutdowns() As String = New String() {"Power menu", "Turn off computer", "Lock computer", "Hibernate", "Sleep", "Log off user"}
     ''' <summary>
     ''' 6 slots for the hot corner actions; slot 0, "Disabled", is the default.
     ''' </summary>
-    Friend Shared corners(5) As String
+    Friend Shared corners() As String = New String() {"Disabled", "EasyDesktop to front", "Lock computer", "Activate screen saver", "Show desktop", "Switch applications"}
     ''' <summary>
     ''' 4 slots. Slot i holds a delay of i + 1 seconds, from "1 second" to "4 seconds".
     ''' </summary>
-    Friend Shared cornerdelay(3) As String
+    Friend Shared cornerdelay() As String = New String() {"1 second", "2 seconds", "3 seconds", "4 seconds"}
     ''' <summary>
     ''' 5 slots for the image sizing modes; "None" comes first as the default.
     ''' </summary>
-    Friend Shared backimagemode(4) As String
+    Friend Shared backimagemode() As String = New String() {"None", "Tile", "Center", "Stretch", "Zoom"}
 End Class
 #Region "OptionSetUp"
 
 
 ''' <summary>
-''' One converter serves every drop-down property. It tells them apart only through whatproperty,
-''' not through the context argument.
+''' One converter serves every drop-down property. It tells them apart through whatproperty, which
+''' it sets from the context argument when the grid supplies one.
 ''' </summary>
 Public Class OptionConverter
     Inherits StringConverter
@@ -62,12 +62,22 @@ Public Class OptionConverter
     End Function
 
     ''' <summary>
-    ''' The list returned depends on the shared whatproperty value, and only the property getters
-    ''' set it. So the list belongs to whichever getter ran last. Each getter must set its number
-    ''' before the grid asks for values, and the numbers here must match those getters: 2 startup
+    ''' The list returned depends on the shared whatproperty value. It is set here from the name of
+    ''' the property in the context, and the property getters also set it. The numbers here must
+    ''' match those getters: 2 startup
     ''' page, 4 macro delay, 5 power button, 6 hot corner, 7 corner delay, 8 background image mode.
     ''' </summary>
     Public Overloads Overrides Function GetStandardValues(ByVal context As ITypeDescriptorContext) As StandardValuesCollection
+        If context IsNot Nothing AndAlso context.PropertyDescriptor IsNot Nothing Then
+            Select Case context.PropertyDescriptor.Name
+                Case "thestartuppage" : whatproperty = 2
+                Case "macrodelays" : whatproperty = 4
+                Case "shutdowns" : whatproperty = 5
+                Case "corners" : whatproperty = 6
+                Case "cornerdelay" : whatproperty = 7
+                Case "backimagemode" : whatproperty = 8
+            End Select
+        End If
         'whatproperty tells which property's list of values to return
         If (whatproperty = 1) Then
             Return New StandardValuesCollection(GlobalClass.OptionStringArray)
@@ -174,7 +184,7 @@ Public Property enablepause() As Boolean
             Dim returnValue As String = ""
             'set what property we are dealing with
             whatproperty = 6
-            ' The option list is filled only on this path, when no value has been set. A getter
+            ' The option list is also filled where the shared array is declared. A getter
             ' that already holds a value leaves the shared array as earlier calls left it.
             If _corners Is Nothing Then
                 'set hot corner options
