@@ -272,6 +272,7 @@ Module Module1
         Const VK_LWIN = &H5B
         keybd_event(VK_LWIN, 0, 0, 0)
         keybd_event(Asc("M"), 0, 0, 0)
+        keybd_event(Asc("M"), 0, KEYEVENTF_KEYUP, 0)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
     End Sub
     Public Function ShiftDown()
@@ -1079,6 +1080,7 @@ skipminatlaunch:
             .StartInfo.WorkingDirectory = workingdirectory
             .StartInfo.WindowStyle = runstyle
             .Start()
+            .Close()
         End With
         If startuplaunch = 1 Then
             Exit Sub
@@ -1099,14 +1101,14 @@ skipminatlaunch:
         End If
         seconds_low = macrodelay 'Variable for how many seconds to delay' 
         Dim previous_time, now_time As Long
-        previous_time = Now.Second
+        previous_time = Now.Ticks \ TimeSpan.TicksPerSecond
         Do
             Application.DoEvents()
             If ShiftDown() = True Then
                 Beep()
                 Exit Sub
             End If
-            now_time = Now.Second
+            now_time = Now.Ticks \ TimeSpan.TicksPerSecond
             If now_time >= (previous_time + seconds_low) Then Exit Do
         Loop Until now_time < previous_time
 skipdelay:
@@ -1173,14 +1175,14 @@ finished:
                     Dim secondsvalue As Integer
                     seconds = Mid(searchstring4(kk), mm + 5, 2)
                     secondsvalue = Val(seconds)
-                    previous_time = Now.Second
+                    previous_time = Now.Ticks \ TimeSpan.TicksPerSecond
                     Do
                         Application.DoEvents()
                         If ShiftDown() = True Then
                             Beep()
                             Exit Sub
                         End If
-                        now_time = Now.Second
+                        now_time = Now.Ticks \ TimeSpan.TicksPerSecond
                         If now_time >= (previous_time + secondsvalue) Then Exit Do
                     Loop Until now_time < previous_time
                     GoTo skip
@@ -1308,6 +1310,7 @@ skippeda:
                         .StartInfo.Arguments = ""
                         .StartInfo.FileName = searchstring5
                         .Start()
+                        .Close()
                     End With
                     GoTo skip
                 End If
