@@ -15,10 +15,9 @@ Partial Public Class Form1
     ''' data is taken as shell items and goes to dofiledrop.
     ''' </summary>
     Private Sub button36_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button36.DragDrop
-        ' Any error in the steps below is ignored and execution goes on with the next statement. A
-        ' failed launch, move or file read therefore shows no message and does not stop the
-        ' handler.
-        On Error Resume Next
+        ' Any runtime error sends execution to DropFailed, which ends the handler, so no later
+        ' step runs with values left over from before the error.
+        On Error GoTo DropFailed
         buttonup(36)
         ' Runs queued window messages, including any raised by buttonup, before launch,
         ' dropmenuitem or dofiledrop start.
@@ -117,6 +116,8 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -124,7 +125,7 @@ Partial Public Class Form1
     ''' same rule.
     ''' </summary>
     Private Sub button37_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button37.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(37)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -201,13 +202,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 38.
     ''' </summary>
     Private Sub button38_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button38.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(38)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -282,13 +285,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 39.
     ''' </summary>
     Private Sub button39_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button39.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(39)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -363,13 +368,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 40.
     ''' </summary>
     Private Sub button40_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button40.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(40)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -444,13 +451,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 41.
     ''' </summary>
     Private Sub button41_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button41.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(41)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -525,13 +534,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 42.
     ''' </summary>
     Private Sub button42_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button42.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(42)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -606,13 +617,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 43.
     ''' </summary>
     Private Sub button43_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button43.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(43)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -687,13 +700,15 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same as button36_DragDrop, for button 44.
     ''' </summary>
     Private Sub button44_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button44.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(44)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -768,6 +783,8 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -775,7 +792,7 @@ Partial Public Class Form1
     ''' DragEnter handler.
     ''' </summary>
     Private Sub button45_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button45.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(45)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -850,6 +867,8 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -876,7 +895,7 @@ Partial Public Class Form1
     ''' Same as button36_DragDrop, for button 46.
     ''' </summary>
     Private Sub button46_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button46.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(46)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -951,6 +970,8 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -958,7 +979,7 @@ Partial Public Class Form1
     ''' 1271, on page 18.
     ''' </summary>
     Private Sub button47_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button47.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(47)
         Application.DoEvents()
         Dim aoffset As Integer
@@ -1033,6 +1054,8 @@ Partial Public Class Form1
             dofiledrop()
         End If
 
+        Exit Sub
+DropFailed:
     End Sub
 
 End Class

@@ -18,9 +18,9 @@ Partial Public Class Form1
     ''' shortcuts.
     ''' </summary>
     Private Sub button60_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button60.DragDrop
-        ' Any runtime error makes execution continue at the next statement, so a failing step does
-        ' not end the handler. Later steps can then run with values left over from earlier drops.
-        On Error Resume Next
+        ' Any runtime error sends execution to DropFailed, which ends the handler, so no later
+        ' step runs with values left over from before the error.
+        On Error GoTo DropFailed
         buttonup(60)
         ' Processes pending window messages, so the change made by buttonup can be painted before
         ' the launch or menu runs. Other queued events can also run at this point, before the drop
@@ -133,12 +133,14 @@ Partial Public Class Form1
             droppingon = 60
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 61. On page 2 the offset is 72, so tile 61 is slot 133.
     ''' </summary>
     Private Sub button61_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button61.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(61)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -230,13 +232,15 @@ Partial Public Class Form1
             droppingon = 61
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
     ''' Same flow as tile 60, for tile 62. On page 3 the offset is 144, so tile 62 is slot 206.
     ''' </summary>
     Private Sub button62_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button62.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(62)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -328,12 +332,14 @@ Partial Public Class Form1
             droppingon = 62
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 63. On page 4 the offset is 216, so tile 63 is slot 279.
     ''' </summary>
     Private Sub button63_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button63.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(63)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -425,12 +431,14 @@ Partial Public Class Form1
             droppingon = 63
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 64. On page 5 the offset is 288, so tile 64 is slot 352.
     ''' </summary>
     Private Sub button64_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button64.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(64)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -522,12 +530,14 @@ Partial Public Class Form1
             droppingon = 64
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 65. On page 6 the offset is 360, so tile 65 is slot 425.
     ''' </summary>
     Private Sub button65_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button65.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(65)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -619,12 +629,14 @@ Partial Public Class Form1
             droppingon = 65
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 66. On page 7 the offset is 432, so tile 66 is slot 498.
     ''' </summary>
     Private Sub button66_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button66.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(66)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -716,12 +728,14 @@ Partial Public Class Form1
             droppingon = 66
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 67. On page 8 the offset is 504, so tile 67 is slot 571.
     ''' </summary>
     Private Sub button67_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button67.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(67)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -813,12 +827,14 @@ Partial Public Class Form1
             droppingon = 67
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 68. On page 9 the offset is 576, so tile 68 is slot 644.
     ''' </summary>
     Private Sub button68_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button68.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(68)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -910,12 +926,14 @@ Partial Public Class Form1
             droppingon = 68
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 69. On page 10 the offset is 648, so tile 69 is slot 717.
     ''' </summary>
     Private Sub button69_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button69.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(69)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -1007,12 +1025,14 @@ Partial Public Class Form1
             droppingon = 69
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 70. On page 11 the offset is 720, so tile 70 is slot 790.
     ''' </summary>
     Private Sub button70_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button70.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(70)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -1107,13 +1127,15 @@ Partial Public Class Form1
             droppingon = 70
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Same flow as tile 60, for tile 71. On page 18 the offset is 1224, so tile 71 is slot 1295,
     ''' the highest slot these handlers produce.
     ''' </summary>
     Private Sub button71_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button71.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(71)
         System.Windows.Forms.Application.DoEvents()
         Dim ps As Integer
@@ -1210,6 +1232,8 @@ Partial Public Class Form1
             droppingon = 71
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Decides which drops tile 20 will accept. Text, which is a tile being dragged, gets Move.

@@ -85,7 +85,7 @@ Partial Public Class Form1
     Private Sub button72_Click(sender As Object, e As EventArgs) Handles button72.Click
     End Sub
     Private Sub button72_DragDrop(sender As Object, e As DragEventArgs) Handles button72.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(72)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -167,6 +167,8 @@ Partial Public Class Form1
             droppingon = 72
             Call dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     Private Sub button72_DragEnter(sender As Object, e As DragEventArgs) Handles button72.DragEnter
         On Error Resume Next

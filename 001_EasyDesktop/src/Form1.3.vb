@@ -385,7 +385,7 @@ Partial Public Class Form1
     ''' anything else is read as shell items.
     ''' </summary>
     Private Sub button18_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button18.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         ' The pressed look is undone first, and DoEvents lets the tile repaint before the drop is
         ' handled.
         buttonup(18)
@@ -444,6 +444,8 @@ Partial Public Class Form1
             droppingon = 18
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>

@@ -100,7 +100,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub tile_DragDrop(sender As Object, e As DragEventArgs) Handles button1.DragDrop, button2.DragDrop, button9.DragDrop, button10.DragDrop,
         button11.DragDrop, button12.DragDrop, button13.DragDrop, button14.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         Dim n As Integer = Val(Mid(sender.Name, 7))
         buttonup(n)
         Application.DoEvents()
@@ -119,6 +119,8 @@ Partial Public Class Form1
             droppingon = n
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>

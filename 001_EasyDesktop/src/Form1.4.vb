@@ -183,7 +183,7 @@ Partial Public Class Form1
     ''' shell items.
     ''' </summary>
     Private Sub button3_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button3.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         ' buttonup and DoEvents run for every drop, before the data is even checked.
         buttonup(3)
         Application.DoEvents()
@@ -273,6 +273,8 @@ Partial Public Class Form1
             droppingon = 3
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -350,7 +352,7 @@ Partial Public Class Form1
     ''' Drop on tile 4; same rules as tile 3.
     ''' </summary>
     Private Sub button4_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button4.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(4)
         Application.DoEvents()
         Dim plus As Integer
@@ -428,6 +430,8 @@ Partial Public Class Form1
             droppingon = 4
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -505,7 +509,7 @@ Partial Public Class Form1
     ''' Drop on tile 5; same rules as tile 3.
     ''' </summary>
     Private Sub button5_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button5.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(5)
         Application.DoEvents()
         Dim plus As Integer
@@ -582,6 +586,8 @@ Partial Public Class Form1
             droppingon = 5
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -658,7 +664,7 @@ Partial Public Class Form1
     ''' Drop on tile 6; same rules as tile 3.
     ''' </summary>
     Private Sub button6_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button6.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(6)
         Application.DoEvents()
         Dim plus As Integer
@@ -735,6 +741,8 @@ Partial Public Class Form1
             droppingon = 6
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -811,7 +819,7 @@ Partial Public Class Form1
     ''' Drop on tile 7; same rules as tile 3.
     ''' </summary>
     Private Sub button7_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button7.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(7)
         Application.DoEvents()
         Dim plus As Integer
@@ -888,6 +896,8 @@ Partial Public Class Form1
             droppingon = 7
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>
@@ -964,7 +974,7 @@ Partial Public Class Form1
     ''' Drop on tile 8; same rules as tile 3.
     ''' </summary>
     Private Sub button8_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles button8.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(8)
         Application.DoEvents()
         Dim plus As Integer
@@ -1041,6 +1051,8 @@ Partial Public Class Form1
             droppingon = 8
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     ''' <summary>

@@ -9,9 +9,9 @@ Partial Public Class Form1
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub button15_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button15.DragDrop
-        ' With On Error Resume Next, a failing statement falls through to the next one. A failed
-        ' step therefore does not stop the launch, move or file-drop calls further down.
-        On Error Resume Next
+        ' Any runtime error sends execution to DropFailed, which ends the handler, so no later
+        ' step runs with values left over from before the error.
+        On Error GoTo DropFailed
         buttonup(15)
         ' DoEvents pumps pending window messages here. Other handlers can run before the drop is
         ' handled and may change shared fields that are read below.
@@ -104,6 +104,8 @@ Partial Public Class Form1
             droppingon = 15
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     Private Sub button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button16.Click
     End Sub
@@ -111,7 +113,7 @@ Partial Public Class Form1
     ''' Same flow as button15_DragDrop, with button index 16.
     ''' </summary>
     Private Sub button16_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button16.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(16)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -187,6 +189,8 @@ Partial Public Class Form1
             droppingon = 16
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
 
     Private Sub button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button17.Click
@@ -196,7 +200,7 @@ Partial Public Class Form1
     ''' Same flow as button15_DragDrop, with button index 17.
     ''' </summary>
     Private Sub button17_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles button17.DragDrop
-        On Error Resume Next
+        On Error GoTo DropFailed
         buttonup(17)
         Application.DoEvents()
         If e.Data.GetDataPresent(DataFormats.Text) Then
@@ -272,6 +276,8 @@ Partial Public Class Form1
             droppingon = 17
             dofiledrop()
         End If
+        Exit Sub
+DropFailed:
     End Sub
     ''' <summary>
     ''' Text drags are accepted with Move, the only effect DoDragDrop in the MouseDown handlers

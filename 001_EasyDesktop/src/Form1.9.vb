@@ -219,7 +219,7 @@ Partial Public Class Form1
 		Dim j As Integer
 		Dim m As Integer
 
-		On Error Resume Next
+		On Error GoTo DropFailed
 
 		buttonup(19)
 		' Lets the released button repaint before a launch, move or file drop runs on the UI
@@ -268,6 +268,8 @@ Partial Public Class Form1
 			droppingon = 19
 			dofiledrop()
 		End If
+        Exit Sub
+DropFailed:
 	End Sub
 	Private Sub button19_DragEnter(sender As Object, e As DragEventArgs) Handles button19.DragEnter
 		On Error Resume Next
@@ -338,7 +340,7 @@ Partial Public Class Form1
 		Dim j As Integer
 		Dim m As Integer
 
-		On Error Resume Next
+		On Error GoTo DropFailed
 
 		buttonup(20)
 		Application.DoEvents()
@@ -377,12 +379,14 @@ Partial Public Class Form1
 			droppingon = 20
 			dofiledrop()
 		End If
+        Exit Sub
+DropFailed:
 	End Sub
 	Private Sub button21_DragDrop(sender As Object, e As DragEventArgs) Handles button21.DragDrop
 		Dim j As Integer
 		Dim m As Integer
 
-		On Error Resume Next
+		On Error GoTo DropFailed
 
 		buttonup(21)
 		Application.DoEvents()
@@ -421,12 +425,14 @@ Partial Public Class Form1
 			droppingon = 21
 			dofiledrop()
 		End If
+        Exit Sub
+DropFailed:
 	End Sub
 	Private Sub button22_DragDrop(sender As Object, e As DragEventArgs) Handles button22.DragDrop
 		Dim j As Integer
 		Dim m As Integer
 
-		On Error Resume Next
+		On Error GoTo DropFailed
 
 		buttonup(22)
 		Application.DoEvents()
@@ -466,12 +472,14 @@ Partial Public Class Form1
 			droppingon = 22
 			dofiledrop()
 		End If
+        Exit Sub
+DropFailed:
 	End Sub
 	Private Sub button23_DragDrop(sender As Object, e As DragEventArgs) Handles button23.DragDrop
 		Dim j As Integer
 		Dim m As Integer
 
-		On Error Resume Next
+		On Error GoTo DropFailed
 
 		buttonup(23)
 		Application.DoEvents()
@@ -511,5 +519,7 @@ Partial Public Class Form1
 			droppingon = 23
 			dofiledrop()
 		End If
+        Exit Sub
+DropFailed:
 	End Sub
 End Class
