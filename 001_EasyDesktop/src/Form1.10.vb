@@ -47,9 +47,9 @@ Partial Public Class Form1
                 ' and is assigned before launch is called.
                 launchwhat = 24 + start
                 launch()
-            Else
-                ' Val reads the leading number of the text and gives 0 when the text does not
-                ' start with one. Text from another program therefore becomes source item 0.
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
+                ' Only text that is a number comes here, and Val turns it into the source item
+                ' number. Other text, such as text from another program, moves nothing.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' The target is the page-adjusted item number. In the file branch, droppingon gets
                 ' only the bare button number.
@@ -102,7 +102,7 @@ DropFailed:
             If Format$(25 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 25 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' The target is 25 + start, the same page-adjusted number the self-drop test
                 ' compares against.
@@ -151,7 +151,7 @@ DropFailed:
             If Format$(26 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 26 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 26 + start
                 createcache = 0
@@ -196,7 +196,7 @@ DropFailed:
             If Format$(27 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 27 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 27 + start
                 createcache = 0
@@ -241,7 +241,7 @@ DropFailed:
             If Format$(28 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 28 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 28 + start
                 createcache = 0
@@ -286,7 +286,7 @@ DropFailed:
             If Format$(29 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 29 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 29 + start
                 createcache = 0
@@ -331,7 +331,7 @@ DropFailed:
             If Format$(30 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 30 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 30 + start
                 createcache = 0
@@ -376,7 +376,7 @@ DropFailed:
             If Format$(31 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 31 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 31 + start
                 createcache = 0
@@ -421,7 +421,7 @@ DropFailed:
             If Format$(32 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 32 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 32 + start
                 createcache = 0
@@ -466,7 +466,7 @@ DropFailed:
             If Format$(33 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 33 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 33 + start
                 createcache = 0
@@ -511,7 +511,7 @@ DropFailed:
             If Format$(34 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 34 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 34 + start
                 createcache = 0
@@ -556,7 +556,7 @@ DropFailed:
             If Format$(35 + start, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 35 + start
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 35 + start
                 createcache = 0

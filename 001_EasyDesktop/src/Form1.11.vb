@@ -94,9 +94,8 @@ Partial Public Class Form1
                 ' passed through this field and not as an argument.
                 launchwhat = 36 + aoffset
                 launch()
-            Else
-                ' Val reads the leading number of the dragged text. Text that does not start with
-                ' a number gives 0, so dropsource becomes 0.
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
+                ' Val reads the dragged text, which is a number here; other text moves nothing.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' The target uses the same page offset as the launch test. For example, page 3 and
                 ' button 36 give 180.
@@ -190,7 +189,7 @@ DropFailed:
             If Format(37 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 37 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 37 + aoffset
                 createcache = 0
@@ -273,7 +272,7 @@ DropFailed:
             If Format(38 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 38 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 38 + aoffset
                 createcache = 0
@@ -356,7 +355,7 @@ DropFailed:
             If Format(39 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 39 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 39 + aoffset
                 createcache = 0
@@ -439,7 +438,7 @@ DropFailed:
             If Format(40 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 40 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 40 + aoffset
                 createcache = 0
@@ -522,7 +521,7 @@ DropFailed:
             If Format(41 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 41 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 41 + aoffset
                 createcache = 0
@@ -605,7 +604,7 @@ DropFailed:
             If Format(42 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 42 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 42 + aoffset
                 createcache = 0
@@ -688,7 +687,7 @@ DropFailed:
             If Format(43 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 43 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 43 + aoffset
                 createcache = 0
@@ -771,7 +770,7 @@ DropFailed:
             If Format(44 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 44 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 44 + aoffset
                 createcache = 0
@@ -855,7 +854,7 @@ DropFailed:
             If Format(45 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 45 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 45 + aoffset
                 createcache = 0
@@ -958,7 +957,7 @@ DropFailed:
             If Format(46 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 46 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 46 + aoffset
                 createcache = 0
@@ -1042,7 +1041,7 @@ DropFailed:
             If Format(47 + aoffset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 47 + aoffset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 47 + aoffset
                 createcache = 0

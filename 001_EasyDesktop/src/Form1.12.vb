@@ -49,10 +49,10 @@ Partial Public Class Form1
             If Format(48 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 48 + ofset
                 launch()
-            Else
-                ' Val reads the leading numeric part of the text and gives 0 when there is none.
-                ' CInt then rounds to a whole slot number. Every text drop that is not an exact
-                ' self-match therefore reaches dropmenuitem with some number, possibly 0.
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
+                ' Val reads the text, which is a number here, and CInt rounds it to a whole slot
+                ' number. Every numeric text drop that is not an exact self-match therefore reaches
+                ' dropmenuitem; other text moves nothing.
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 ' Target slot includes the page offset, so the same button addresses a different
                 ' slot on each page.
@@ -106,7 +106,7 @@ DropFailed:
             If Format(49 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 49 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 49 + ofset
                 createcache = 0
@@ -150,7 +150,7 @@ DropFailed:
             If Format(50 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 50 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 50 + ofset
                 createcache = 0
@@ -194,7 +194,7 @@ DropFailed:
             If Format(51 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 51 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 51 + ofset
                 createcache = 0
@@ -238,7 +238,7 @@ DropFailed:
             If Format(52 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 52 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 52 + ofset
                 createcache = 0
@@ -285,7 +285,7 @@ DropFailed:
             If Format(53 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 53 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 53 + ofset
                 createcache = 0
@@ -329,7 +329,7 @@ DropFailed:
             If Format(54 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 54 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 54 + ofset
                 createcache = 0
@@ -373,7 +373,7 @@ DropFailed:
             If Format(55 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 55 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 55 + ofset
                 createcache = 0
@@ -417,7 +417,7 @@ DropFailed:
             If Format(56 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 56 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 56 + ofset
                 createcache = 0
@@ -461,7 +461,7 @@ DropFailed:
             If Format(57 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 57 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 57 + ofset
                 createcache = 0
@@ -505,7 +505,7 @@ DropFailed:
             If Format(58 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 58 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 58 + ofset
                 createcache = 0
@@ -551,7 +551,7 @@ DropFailed:
             If Format(59 + ofset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 59 + ofset
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = CInt(Val(e.Data.GetData(DataFormats.Text)))
                 droptarget2 = 59 + ofset
                 createcache = 0

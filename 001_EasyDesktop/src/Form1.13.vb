@@ -112,9 +112,9 @@ Partial Public Class Form1
             If Format((60 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 60 + ps
                 launch()
-            Else
-                ' Val reads only the leading numeric part of the text. "204" gives 204, "12abc"
-                ' gives 12, and text with no leading number gives 0.
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
+                ' Val reads the text, which is a number here: "204" gives 204. Text that is not a
+                ' number moves nothing.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' This is the absolute slot, tile number plus page offset. It is not the on-screen
                 ' tile number.
@@ -221,7 +221,7 @@ DropFailed:
             If Format((61 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 61 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 61 + ps
                 createcache = 0
@@ -321,7 +321,7 @@ DropFailed:
             If Format((62 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 62 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 62 + ps
                 createcache = 0
@@ -420,7 +420,7 @@ DropFailed:
             If Format((63 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 63 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 63 + ps
                 createcache = 0
@@ -519,7 +519,7 @@ DropFailed:
             If Format((64 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 64 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 64 + ps
                 createcache = 0
@@ -618,7 +618,7 @@ DropFailed:
             If Format((65 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 65 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 65 + ps
                 createcache = 0
@@ -717,7 +717,7 @@ DropFailed:
             If Format((66 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 66 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 66 + ps
                 createcache = 0
@@ -816,7 +816,7 @@ DropFailed:
             If Format((67 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 67 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 67 + ps
                 createcache = 0
@@ -915,7 +915,7 @@ DropFailed:
             If Format((68 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 68 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 68 + ps
                 createcache = 0
@@ -1014,7 +1014,7 @@ DropFailed:
             If Format((69 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 69 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 69 + ps
                 createcache = 0
@@ -1113,7 +1113,7 @@ DropFailed:
             If Format((70 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 70 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 ' Val turns the dragged slot text into a number. Text with no leading number
                 ' yields 0.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
@@ -1219,7 +1219,7 @@ DropFailed:
             If Format((71 + ps), "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 71 + ps
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 71 + ps
                 ' Cleared before the menu, as with every tile-to-tile drop.

@@ -416,7 +416,7 @@ Partial Public Class Form1
                 If Format((18 + launchpage), "#") = e.Data.GetData(DataFormats.Text) Then
                     launchwhat = 18 + launchpage
                     launch()
-                Else
+                ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                     ' Val yields 0 for text that does not start with a number, so other text
                     ' dropped here reaches dropmenuitem with a source of 0.
                     dropsource = Val(e.Data.GetData(DataFormats.Text))

@@ -108,7 +108,7 @@ Partial Public Class Form1
             If Format(n + (currentpage - 1) * 72, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = n + (currentpage - 1) * 72
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = n + (currentpage - 1) * 72
                 createcache = 0

@@ -254,9 +254,9 @@ Partial Public Class Form1
             If Format(3 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 3 + plus
                 launch()
-            Else
-                ' Val turns the text into a number. Text that does not begin with digits, such as
-                ' text dragged from another program, gives 0.
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
+                ' Val turns the text into a number. Text that is not a number, such as text
+                ' dragged from another program, moves nothing.
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 droptarget2 = 3 + plus
                 ' dropmenuitem takes no arguments, so dropsource, droptarget2 and createcache must
@@ -417,7 +417,7 @@ DropFailed:
             If Format(4 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 4 + plus
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' For example, tile 4 on page 18 is entry 1228.
                 droptarget2 = 4 + plus
@@ -574,7 +574,7 @@ DropFailed:
             If Format(5 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 5 + plus
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' For example, tile 5 on page 5 is entry 293.
                 droptarget2 = 5 + plus
@@ -729,7 +729,7 @@ DropFailed:
             If Format(6 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 6 + plus
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' For example, tile 6 on page 18 is entry 1230.
                 droptarget2 = 6 + plus
@@ -884,7 +884,7 @@ DropFailed:
             If Format(7 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 7 + plus
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' For example, tile 7 on page 10 is entry 655.
                 droptarget2 = 7 + plus
@@ -1039,7 +1039,7 @@ DropFailed:
             If Format(8 + plus, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 8 + plus
                 launch()
-            Else
+            ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
                 dropsource = Val(e.Data.GetData(DataFormats.Text))
                 ' For example, tile 8 on page 2 is entry 80.
                 droptarget2 = 8 + plus

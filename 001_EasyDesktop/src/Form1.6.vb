@@ -86,10 +86,10 @@ Partial Public Class Form1
                 launch()
                 Exit Sub
             End If
+            If Not IsNumeric(e.Data.GetData(DataFormats.Text)) Then Exit Sub
 
-            ' Every other text drop is treated as a move from slot dropsource to this slot. Text
-            ' dragged from other programs also arrives here, and Val returns 0 when the text does
-            ' not begin with a number.
+            ' Every other text drop that is a number is treated as a move from slot dropsource to
+            ' this slot. Text that is not a number, such as text from other programs, moves nothing.
             dropsource = Val(e.Data.GetData(DataFormats.Text))
             ' droptarget2 holds the page-adjusted slot number: on page 2, button 15 gives 87.
             droptarget2 = 15 + offset
@@ -179,6 +179,7 @@ DropFailed:
                 launch()
                 Exit Sub
             End If
+            If Not IsNumeric(e.Data.GetData(DataFormats.Text)) Then Exit Sub
 
             dropsource = Val(e.Data.GetData(DataFormats.Text))
             droptarget2 = 16 + offset
@@ -266,6 +267,7 @@ DropFailed:
                 launch()
                 Exit Sub
             End If
+            If Not IsNumeric(e.Data.GetData(DataFormats.Text)) Then Exit Sub
 
             dropsource = Val(e.Data.GetData(DataFormats.Text))
             droptarget2 = 17 + offset

@@ -252,7 +252,7 @@ Partial Public Class Form1
 			If Format(19 + m, "#") = e.Data.GetData(DataFormats.Text) Then
 				launchwhat = 19 + m
 				launch()
-			Else
+			ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
 				' Any other number is the slot the drag started from, so the item there is moved
 				' onto this button.
 				dropsource = Val(e.Data.GetData(DataFormats.Text))
@@ -368,7 +368,7 @@ DropFailed:
 			If Format(20 + m, "#") = e.Data.GetData(DataFormats.Text) Then
 				launchwhat = 20 + m
 				launch()
-			Else
+			ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
 				dropsource = Val(e.Data.GetData(DataFormats.Text))
 				droptarget2 = 20 + m
 				createcache = 0
@@ -414,7 +414,7 @@ DropFailed:
 			If Format(21 + m, "#") = e.Data.GetData(DataFormats.Text) Then
 				launchwhat = 21 + m
 				launch()
-			Else
+			ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
 				dropsource = Val(e.Data.GetData(DataFormats.Text))
 				droptarget2 = 21 + m
 				createcache = 0
@@ -461,7 +461,7 @@ DropFailed:
 			If Format(22 + m, "#") = e.Data.GetData(DataFormats.Text) Then
 				launchwhat = 22 + m
 				launch()
-			Else
+			ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
 				dropsource = Val(e.Data.GetData(DataFormats.Text))
 				droptarget2 = 22 + m
 				createcache = 0
@@ -508,7 +508,7 @@ DropFailed:
 			If Format(23 + m, "#") = e.Data.GetData(DataFormats.Text) Then
 				launchwhat = 23 + m
 				launch()
-			Else
+			ElseIf IsNumeric(e.Data.GetData(DataFormats.Text)) Then
 				dropsource = Val(e.Data.GetData(DataFormats.Text))
 				droptarget2 = 23 + m
 				createcache = 0
