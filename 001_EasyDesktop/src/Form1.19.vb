@@ -183,11 +183,11 @@ Partial Public Class Form1
         ' Default cursors must be turned off here, or the system cursor would replace the one
         ' assigned below.
         e.UseDefaultCursors = False
-        ' A Move effect shows dragcursor. DragDropEffects.None is 0, so the next test is always
-        ' true, and every effect without Move shows Cursors.No.
+        ' A Move effect shows dragcursor, no effect shows Cursors.No, and any other effect, such
+        ' as Copy or Link alone, the default cursor.
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -202,7 +202,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -217,7 +217,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -232,7 +232,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -247,7 +247,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -262,7 +262,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -277,7 +277,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -292,7 +292,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -307,7 +307,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -322,7 +322,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -337,7 +337,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -352,7 +352,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -367,7 +367,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -382,7 +382,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -397,7 +397,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -412,7 +412,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -427,7 +427,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -442,7 +442,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -457,7 +457,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -472,7 +472,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -487,7 +487,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -502,7 +502,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -517,7 +517,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = 0 Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default

@@ -31,9 +31,9 @@ Partial Public Class Form1
         ' flags, e.g. Move Or Scroll.
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
-            ' DragDropEffects.None is zero, so the ElseIf test holds for every value. Any effect
-            ' without Move, including Copy or Link alone, gets the "not allowed" cursor.
+        ElseIf e.Effect = DragDropEffects.None Then
+            ' Only a target that takes no drop gets the "not allowed" cursor; Copy or Link alone
+            ' gets the default one.
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -51,7 +51,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -70,7 +70,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -89,7 +89,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -108,7 +108,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -127,7 +127,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -146,7 +146,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -165,7 +165,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -184,7 +184,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -203,7 +203,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -222,7 +222,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -241,7 +241,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -260,7 +260,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -279,7 +279,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -298,7 +298,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -317,7 +317,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -336,7 +336,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -355,7 +355,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -374,7 +374,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -393,7 +393,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -412,7 +412,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -431,7 +431,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -450,7 +450,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -469,7 +469,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -488,7 +488,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -507,7 +507,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -526,7 +526,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -545,7 +545,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -564,7 +564,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -583,7 +583,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -602,7 +602,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -621,7 +621,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -640,7 +640,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -659,7 +659,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -678,7 +678,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -697,7 +697,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
@@ -716,7 +716,7 @@ Partial Public Class Form1
         e.UseDefaultCursors = False
         If (e.Effect And DragDropEffects.Move) = DragDropEffects.Move Then
             Cursor.Current = dragcursor
-        ElseIf (e.Effect And DragDropEffects.None) = DragDropEffects.None Then
+        ElseIf e.Effect = DragDropEffects.None Then
             Cursor.Current = Cursors.No
         Else
             Cursor.Current = Cursors.Default
