@@ -554,8 +554,8 @@ NextDrive:
         ' While full screen is forced, every resize snaps the form back to the primary screen's
         ' working area, which excludes the taskbar.
         If forcefullscreen = 1 Then
-            Me.Left = 0
-            Me.Top = 0
+            Me.Left = SystemInformation.WorkingArea.Left
+            Me.Top = SystemInformation.WorkingArea.Top
             Me.Width = SystemInformation.WorkingArea.Width
             Me.Height = SystemInformation.WorkingArea.Height
         End If

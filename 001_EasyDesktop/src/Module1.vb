@@ -232,8 +232,8 @@ Module Module1
             Form1.MinimizeBox = False
             Form1.MaximizeBox = False
             Form1.WindowState = FormWindowState.Normal
-            Form1.Left = 0
-            Form1.Top = 0
+            Form1.Left = System.Windows.Forms.SystemInformation.WorkingArea.Left
+            Form1.Top = System.Windows.Forms.SystemInformation.WorkingArea.Top
             Form1.Width = System.Windows.Forms.SystemInformation.WorkingArea.Width
             Form1.Height = System.Windows.Forms.SystemInformation.WorkingArea.Height
             Application.DoEvents()
