@@ -290,8 +290,7 @@ Partial Public Class Form1
     ''' icon.
     ''' </summary>
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
-        On Error Resume Next
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim iniFilename As String
         ' Outside pages 1 to 18, iniFilename stays Nothing and holdrow stays 0.
         If currentpage = 1 Then iniFilename = mainpath & "\" & "page1.dat"
@@ -352,6 +351,10 @@ Partial Public Class Form1
         Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
         ' Redraws only after both stores hold the new value.
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
     Private Sub ToolStripMenuItem3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem3.Click
     End Sub
@@ -360,8 +363,7 @@ Partial Public Class Form1
     ''' The page and slot mapping is the same as in ToolStripMenuItem9_Click.
     ''' </summary>
     Private Sub FolderToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FolderToolStripMenuItem.Click
-        On Error Resume Next
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim iniFilename As String
         If currentpage = 1 Then iniFilename = mainpath & "\" & "page1.dat"
         If currentpage = 2 Then iniFilename = mainpath & "\" & "page2.dat"
@@ -414,14 +416,17 @@ Partial Public Class Form1
         Dim keyName As String = "icon"
         Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
     ''' <summary>
     ''' Sets the icon type of the tile being edited on the current page to "2", the globe icon.
     ''' The page and slot mapping is the same as in ToolStripMenuItem9_Click.
     ''' </summary>
     Private Sub GLobeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GLobeToolStripMenuItem.Click
-        On Error Resume Next
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim iniFilename As String
         If currentpage = 1 Then iniFilename = mainpath & "\" & "page1.dat"
         If currentpage = 2 Then iniFilename = mainpath & "\" & "page2.dat"
@@ -473,5 +478,9 @@ Partial Public Class Form1
         Dim keyName As String = "icon"
         Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 End Class

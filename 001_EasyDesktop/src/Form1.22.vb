@@ -11,13 +11,11 @@ Partial Public Class Form1
     ''' array and to the page's own settings file, then redraws the menu.
     ''' </summary>
     Private Sub EmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailToolStripMenuItem.Click
-        ' Any failure, such as an index outside the icons array or a locked file, is skipped and
-        ' the next statement still runs. So a failed icons.dat write does not stop the
-        ' settings-file write or the redraw.
-        On Error Resume Next
+        ' A failing step, such as an index outside the icons array or a locked file, stops the
+        ' remaining steps. The file is closed, a message is shown and the menu is not redrawn.
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         ' Each of the eighteen pages has its own settings file. If currentpage is outside 1 to 18,
         ' none of these lines match and ipath stays Nothing.
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
@@ -83,16 +81,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as the email handler, with icon code "4".
     ''' </summary>
     Private Sub StarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StarToolStripMenuItem.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -150,16 +151,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps, with icon code "5".
     ''' </summary>
     Private Sub ApplicationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplicationToolStripMenuItem.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -217,16 +221,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps, with icon code "6".
     ''' </summary>
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -282,16 +289,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps, with icon code "7".
     ''' </summary>
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -347,16 +357,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps, with icon code "8".
     ''' </summary>
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -412,16 +425,19 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps, with icon code "9".
     ''' </summary>
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim ipath As String
 
-        On Error Resume Next
         If currentpage = 1 Then ipath = mainpath & "\page1.dat"
         If currentpage = 2 Then ipath = mainpath & "\page2.dat"
         If currentpage = 3 Then ipath = mainpath & "\page3.dat"
@@ -477,6 +493,10 @@ Partial Public Class Form1
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
 End Class

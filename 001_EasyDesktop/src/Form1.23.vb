@@ -12,8 +12,7 @@ Partial Public Class Form1
     ''' Next a failing step is skipped and the later steps still run.
     ''' </summary>
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
-        On Error Resume Next
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim IniFile As String
 
         'determine page
@@ -79,13 +78,17 @@ Partial Public Class Form1
         ' Called after both writes, so the redraw comes after the new icon is stored.
         drawmenu()
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as the icon "10" handler, but stores icon "11".
     ''' </summary>
     Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim IniFile As String
 
         'determine page
@@ -139,14 +142,17 @@ Partial Public Class Form1
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", newItemName, IniFile)
         drawmenu()
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as the icon "10" handler, but stores icon "12".
     ''' </summary>
     Private Sub ToolStripMenuItem11_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem11.Click
-        On Error Resume Next
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim IniFile As String
 
         'determine page
@@ -200,6 +206,10 @@ Partial Public Class Form1
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", newItemName, IniFile)
         drawmenu()
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>

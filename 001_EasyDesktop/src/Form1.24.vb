@@ -596,7 +596,7 @@ NextDrive:
 
     Private Sub ToolStripMenuItem12_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem12.Click
 
-        On Error Resume Next
+        On Error GoTo SaveFailed
 
 
         Dim afile As String
@@ -685,6 +685,10 @@ NextDrive:
         drawmenu()
 
 
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
 End Class

@@ -244,7 +244,7 @@ SaveFailed:
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "15".
     ''' </summary>
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -436,13 +436,17 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "15", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "16".
     ''' </summary>
     Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -634,13 +638,17 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "16", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "17".
     ''' </summary>
     Private Sub ToolStripMenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem16.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -832,13 +840,17 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "17", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "18".
     ''' </summary>
     Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem17.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -1030,13 +1042,17 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "18", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "19".
     ''' </summary>
     Private Sub ToolStripMenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem18.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -1228,13 +1244,17 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "19", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
     ''' Same steps as ToolStripMenuItem13_Click, storing icon code "20".
     ''' </summary>
     Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         Dim per As String
 
 
@@ -1426,6 +1446,10 @@ SaveFailed:
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "20", per)
 
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>

@@ -97,7 +97,7 @@ Partial Public Class Form1
     ''' Sets the icon of the tile being edited to "21", the sprocket, or "22", the alert sign.
     ''' </summary>
     Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click, ToolStripMenuItem21.Click
-        On Error Resume Next
+        On Error GoTo SaveFailed
         currentitem = editwhichbutton + (currentpage - 1) * 72
         icons(currentitem) = If(sender Is ToolStripMenuItem20, "21", "22")
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary)
@@ -105,6 +105,10 @@ Partial Public Class Form1
         FileClose(1)
         WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", icons(currentitem), mainpath & "\page" & currentpage & ".dat")
         drawmenu()
+        Exit Sub
+SaveFailed:
+        FileClose(1)
+        MsgBox("The icon could not be saved: " & Err.Description)
     End Sub
 
     ''' <summary>
