@@ -59,12 +59,23 @@ Public Class SetupTests
              End Sub)
         ' The window shows what is stored; Cancel stores nothing.
         Dim shown As String = Nothing
+        Dim lists As String = Nothing
+        ' Each option row's drop-down offers its own list, whichever row the grid read last.
+        Dim Choices = Function(name As String)
+                          Dim grid = Application.OpenForms.OfType(Of Preferences)().Single().PropertyGrid1
+                          Dim row = grid.SelectedGridItem
+                          Do While row.Parent IsNot Nothing : row = row.Parent : Loop
+                          row = row.GridItems.Cast(Of GridItem)().SelectMany(Function(c) c.GridItems.Cast(Of GridItem)()).First(Function(r) r.PropertyDescriptor.Name = name)
+                          Return String.Join(",", row.PropertyDescriptor.Converter.GetStandardValues(CType(row, ComponentModel.ITypeDescriptorContext)).Cast(Of String)())
+                      End Function
         ExpectPreferences(Sub(p)
                               shown = p.morning & "|" & p.thestartuppage & "|" & p.cornerdelay & "|" & p.macrodelays & "|" & p.enablespecialchar
+                              lists = Choices("thestartuppage") & "|" & Choices("cornerdelay")
                               p.morning = "Not kept"
                           End Sub, False)
         OnUi(Sub() f.ButtonItem100.RaiseClick())
         Assert.Equal("Morning!|2|3 seconds|2 seconds|True", shown)
+        Assert.Equal("Remember last,1,2,3,4,5,6,7,8,9,10,11,12,13,14,15,16,17,18|1 second,2 seconds,3 seconds,4 seconds", lists)
         Assert.Equal("Morning!", Setting("morning"))
     End Sub
 

@@ -144,6 +144,10 @@ Public Class TilesTests
             Shift(f, False)
         End Try
         Assert.Equal({"Mover", "Mover"}, {ReadIni("page1.dat", "9", "title"), ReadIni("page1.dat", "12", "title")})
+        ' Text that is no tile's number moves nothing: words from another program, or a number
+        ' past what a slot can hold.
+        Drop(f, 9, New DataObject(DataFormats.Text, "hello"))
+        Drop(f, 6, New DataObject(DataFormats.Text, "99999999999"))
         f = Restart()
         Assert.Equal({"Mover", "", "Mover"}, OnUi(Function() {StartTests.TileOf(f, 9).Text, StartTests.TileOf(f, 6).Text, StartTests.TileOf(f, 12).Text}))
     End Sub
@@ -189,6 +193,10 @@ Public Class TilesTests
     <Fact>
     Public Sub DigitThenLetterRunsThatTileOfTheColumn()
         Dim f = Start()
+        ' A column has 18 tiles, A to R: a later letter runs nothing.
+        StartTests.KeyUp(f, Keys.D1)
+        StartTests.KeyUp(f, Keys.U)
+        Assert.Empty(Runs())
         StartTests.KeyUp(f, Keys.D2)
         Assert.Equal("(C) Keyed", OnUi(Function() StartTests.TileOf(f, 21).Text))
         StartTests.KeyUp(f, Keys.C)
