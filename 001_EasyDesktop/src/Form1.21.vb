@@ -343,12 +343,9 @@ Partial Public Class Form1
         FilePut(1, icons)
         FileClose(1)
 
-        Dim iconValue As String = "0"
         ' Format with "#" gives a bare number like "5" as the section name, but an empty
         ' string for 0.
-        Dim sectionName As String = Format(editwhichbutton, "#")
-        Dim keyName As String = "icon"
-        Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "0", iniFilename)
         ' Redraws only after both stores hold the new value.
         drawmenu()
         Exit Sub
@@ -404,17 +401,14 @@ SaveFailed:
         If currentpage = 17 Then holdrow = 1152
         If currentpage = 18 Then holdrow = 1224
         currentitem = editwhichbutton + holdrow
-        ' This must match iconValue below.
+        ' This must match the value written to the page file below.
         icons(currentitem) = "1"
 
         FileOpen(1, mainpath & "\" & "icons.dat", OpenMode.Binary)
         FilePut(1, icons)
         FileClose(1)
 
-        Dim iconValue As String = "1"
-        Dim sectionName As String = Format(editwhichbutton, "#")
-        Dim keyName As String = "icon"
-        Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "1", iniFilename)
         drawmenu()
         Exit Sub
 SaveFailed:
@@ -467,16 +461,13 @@ SaveFailed:
         If currentpage = 17 Then holdrow = 1152
         If currentpage = 18 Then holdrow = 1224
         currentitem = editwhichbutton + holdrow
-        ' This must match iconValue below.
+        ' This must match the value written to the page file below.
         icons(currentitem) = "2"
         FileOpen(1, mainpath & "\" & "icons.dat", OpenMode.Binary)
         FilePut(1, icons)
         FileClose(1)
 
-        Dim iconValue As String = "2"
-        Dim sectionName As String = Format(editwhichbutton, "#")
-        Dim keyName As String = "icon"
-        Dim ret1 = WritePrivateProfileString(sectionName, keyName, iconValue, iniFilename)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "2", iniFilename)
         drawmenu()
         Exit Sub
 SaveFailed:

@@ -60,7 +60,6 @@ Partial Public Class Form1
         ' Turns the page-local button number into the global slot. For example, button 5 on page 3
         ' gives 144 + 5 = 149.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
         ' Updated before the file write and drawmenu so both see the new style.
         icons(currentitem) = "3"
         ' Rewrites the whole icons array from the start of icons.dat, not just the changed slot.
@@ -70,13 +69,10 @@ Partial Public Class Form1
         FileClose(1)
 
 
-        ' Must be the same code stored in icons(currentitem) above, or the two stores disagree.
-        Dim seticon As String
-        seticon = "3"
-
-        ' The section is the page-local button number, not currentitem. Each page file numbers its
-        ' buttons from its own start. The API's return value is kept in b but never checked.
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        ' The value must be the code stored in icons(currentitem) above, or the two stores
+        ' disagree. The section is the page-local button number, not currentitem. Each page file
+        ' numbers its buttons from its own start.
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "3", ipath)
         ' Runs last so the menu is rebuilt from both updated stores.
         drawmenu()
 
@@ -134,7 +130,6 @@ SaveFailed:
         ' Global slot = page offset + local button. For example, page 2, button 10 gives 72 + 10 =
         ' 82.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
         ' Stored before saving and redrawing so drawmenu sees it.
         icons(currentitem) = "4"
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
@@ -142,12 +137,9 @@ SaveFailed:
         FileClose(1)
 
 
-        Dim seticon As String
-        ' Kept equal to the code in icons(currentitem).
-        seticon = "4"
-
-        ' Uses the local button number as the section in the page file.
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        ' Kept equal to the code in icons(currentitem). Uses the local button number as the
+        ' section in the page file.
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "4", ipath)
         drawmenu()
 
 
@@ -203,8 +195,7 @@ SaveFailed:
         If currentpage = 18 Then iVal = 1224
         ' Page offset (multiple of 72) plus local button number gives the slot in icons.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
-        ' Must match seticon below.
+        ' Must match the value written to the page file below.
         icons(currentitem) = "5"
         ' The whole array is written back to icons.dat under file number 1.
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
@@ -212,12 +203,9 @@ SaveFailed:
         FileClose(1)
 
 
-        Dim seticon As String
-        seticon = "5"
-
         ' The page file is keyed by local button number. Writing it after icons.dat keeps both
         ' stores on code "5".
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "5", ipath)
         drawmenu()
 
 
@@ -273,19 +261,15 @@ SaveFailed:
         If currentpage = 18 Then iVal = 1224
         ' For example, page 18, button 1 gives 1224 + 1 = 1225.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
-        ' Must match seticon below.
+        ' Must match the value written to the page file below.
         icons(currentitem) = "6"
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         FilePut(1, icons)
         FileClose(1)
 
 
-        Dim seticon As String
-        seticon = "6"
-
         ' Section is the local button number, key "icon".
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "6", ipath)
         drawmenu()
 
 
@@ -341,19 +325,15 @@ SaveFailed:
         If currentpage = 18 Then iVal = 1224
         ' Page offset plus local button number gives the global slot.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
-        ' Must match seticon below.
+        ' Must match the value written to the page file below.
         icons(currentitem) = "7"
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         FilePut(1, icons)
         FileClose(1)
 
 
-        Dim seticon As String
-        seticon = "7"
-
         ' Written after icons.dat, so drawmenu runs only after both stores hold "7".
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "7", ipath)
         drawmenu()
 
 
@@ -409,19 +389,15 @@ SaveFailed:
         If currentpage = 18 Then iVal = 1224
         ' Page offset plus local button number gives the global slot.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
-        ' Must match seticon below.
+        ' Must match the value written to the page file below.
         icons(currentitem) = "8"
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         FilePut(1, icons)
         FileClose(1)
 
 
-        Dim seticon As String
-        seticon = "8"
-
         ' Section is the local button number, key "icon".
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "8", ipath)
         drawmenu()
 
 
@@ -477,19 +453,15 @@ SaveFailed:
         If currentpage = 18 Then iVal = 1224
         ' Page offset plus local button number gives the global slot.
         currentitem = editwhichbutton + iVal
-        Dim b As Object
-        ' Must match seticon below.
+        ' Must match the value written to the page file below.
         icons(currentitem) = "9"
         FileOpen(1, mainpath & "\icons.dat", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
         FilePut(1, icons)
         FileClose(1)
 
 
-        Dim seticon As String
-        seticon = "9"
-
         ' Section is the local button number, key "icon". drawmenu follows so the new style shows.
-        b = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", seticon, ipath)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "9", ipath)
         drawmenu()
 
 

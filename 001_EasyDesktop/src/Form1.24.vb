@@ -677,8 +677,7 @@ NextDrive:
         FileClose(1)
 
 
-        Dim value As String = "13"
-        Dim result1 As Object = WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", value, afile)
+        WritePrivateProfileString(Format(editwhichbutton, "#"), "icon", "13", afile)
 
 
         ' This redraws after both writes so the tile shows the new icon straight away.

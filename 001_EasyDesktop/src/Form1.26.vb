@@ -416,8 +416,8 @@ Partial Public Class Form1
             ' global slots. On page 2, section "1" matches slot 73 and section "72" matches slot
             ' 144.
             For X As Integer = 1 To 72
-                howmany = WritePrivateProfileString(Format(X, "#"), "textcolor", tcolor, file)
-                howmany = WritePrivateProfileString(Format(X, "#"), "backcolor", backcolor, file)
+                WritePrivateProfileString(Format(X, "#"), "textcolor", tcolor, file)
+                WritePrivateProfileString(Format(X, "#"), "backcolor", backcolor, file)
             Next
             ' Only the current page's slots take the defaults; the other pages keep their colours.
             For X As Integer = min To max

@@ -413,101 +413,101 @@ Partial Public Class Form1
             spaces = menutitle(x)
             var1 = Format(x - tempvar, "#")
             var2 = "title"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             startups(x) = ListView1.Items(listindex).SubItems(1).Text
 
             spaces = startups(x)
             var2 = Format(x - tempvar, "#")
             var1 = "launchatstartup"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             menucenter(x) = ListView1.Items(listindex).SubItems(2).Text
 
             spaces = menucenter(x)
             var1 = Format(x - tempvar, "#")
             var2 = "center"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             descriptions(x) = ListView1.Items(listindex).SubItems(3).Text
 
             spaces = descriptions(x)
             var2 = Format(x - tempvar, "#")
             var1 = "description"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             menuhide(x) = ListView1.Items(listindex).SubItems(4).Text
 
             spaces = menuhide(x)
             var1 = Format(x - tempvar, "#")
             var2 = "hidden"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             icons(x) = ListView1.Items(listindex).SubItems(5).Text
 
             spaces = icons(x)
             var2 = Format(x - tempvar, "#")
             var1 = "icon"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             menutextcolor(x) = ListView1.Items(listindex).SubItems(6).Text
 
             spaces = menutextcolor(x)
             var1 = Format(x - tempvar, "#")
             var2 = "textcolor"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             menubackcolor(x) = ListView1.Items(listindex).SubItems(7).Text
 
             spaces = menubackcolor(x)
             var2 = Format(x - tempvar, "#")
             var1 = "backcolor"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(8).Text
             var1 = Format(x - tempvar, "#")
             var2 = "runstyle"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(9).Text
             var2 = Format(x - tempvar, "#")
             var1 = "admin"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(10).Text
             var1 = Format(x - tempvar, "#")
             var2 = "launchatstartup"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(11).Text
             var2 = Format(x - tempvar, "#")
             var1 = "password"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(12).Text
             var1 = Format(x - tempvar, "#")
             var2 = "prompt"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(13).Text
             var2 = Format(x - tempvar, "#")
             var1 = "macro"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(14).Text
             var1 = Format(x - tempvar, "#")
             var2 = "defaultdir"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(15).Text
             var2 = Format(x - tempvar, "#")
             var1 = "switches"
-            ret = WritePrivateProfileString(var2, var1, spaces, myfilename)
+            WritePrivateProfileString(var2, var1, spaces, myfilename)
 
             spaces = ListView1.Items(listindex).SubItems(16).Text
             var1 = Format(x - tempvar, "#")
             var2 = "commandline"
-            ret = WritePrivateProfileString(var1, var2, spaces, myfilename)
+            WritePrivateProfileString(var1, var2, spaces, myfilename)
 
             listindex = listindex + 1
         Next
