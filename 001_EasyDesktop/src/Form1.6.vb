@@ -81,7 +81,7 @@ Partial Public Class Form1
             ' handler. When it equals this slot's own number, the shortcut was dropped back on its
             ' own slot, and it is launched instead of moved. The match is exact string equality,
             ' so this Format call must stay in step with the one in MouseDown.
-            If CStr(Format(15 + offset, "#")) = e.Data.GetData(DataFormats.Text) Then
+            If Format(15 + offset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 15 + offset
                 launch()
                 Exit Sub
@@ -174,7 +174,7 @@ DropFailed:
             End If
 
             ' Page-adjusted number for button 16: on page 2 it is "88".
-            If CStr(Format(16 + offset, "#")) = e.Data.GetData(DataFormats.Text) Then
+            If Format(16 + offset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 16 + offset
                 launch()
                 Exit Sub
@@ -262,7 +262,7 @@ DropFailed:
             End If
 
             ' Page-adjusted number for button 17: on page 2 it is "89".
-            If CStr(Format(17 + offset, "#")) = e.Data.GetData(DataFormats.Text) Then
+            If Format(17 + offset, "#") = e.Data.GetData(DataFormats.Text) Then
                 launchwhat = 17 + offset
                 launch()
                 Exit Sub
