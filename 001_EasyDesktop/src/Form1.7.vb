@@ -482,11 +482,11 @@ restorefiles:
                     End If
                     If cornermode = "Switch applications" Then
                         If iswindows10 = 1 Then
-                            ' Sends Win+Tab. Flag 2 on a keybd_event call releases the key.
+                            ' Sends Win+Tab.
                             keybd_event(VK_LWIN, 0, 0, 0)
                             keybd_event(VK_TAB, 0, 0, 0)
-                            keybd_event(VK_TAB, 0, 2, 0)
-                            keybd_event(VK_LWIN, 0, 2, 0)
+                            keybd_event(VK_TAB, 0, KEYEVENTF_KEYUP, 0)
+                            keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
                             Exit Sub
                         Else
                             ' On systems other than Windows 10, this mode starts Explorer with a

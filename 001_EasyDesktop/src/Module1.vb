@@ -797,7 +797,7 @@ Module Module1
         Else
             SetForegroundWindow(desiredwin)
         End If
-        ShowWindow(desiredwin, 5)
+        ShowWindow(desiredwin, SW_SHOW)
         SetForegroundWindow(desiredwin)
 skipswap:
         Application.DoEvents()
@@ -1252,9 +1252,9 @@ skipped:
                         SetForegroundWindow(desiredwin)
                     End If
                     If IsIconic(desiredwin) Then
-                        ShowWindow(desiredwin, 9)
+                        ShowWindow(desiredwin, SW_RESTORE)
                     Else
-                        ShowWindow(desiredwin, 5)
+                        ShowWindow(desiredwin, SW_SHOW)
                     End If
                     SetForegroundWindow(desiredwin)
                     GoTo skip
@@ -1775,7 +1775,7 @@ skippassword:
 
     Declare Function SHGetSpecialFolderLocation Lib "shell32.dll" (ByVal hwnd As Integer, ByVal folderid As Integer, ByRef shidl As ITEMIDLIST) As Long
 
-    Private Const KEYEVENTF_KEYUP As Integer = &H2
+    Public Const KEYEVENTF_KEYUP As Integer = &H2
     Public Const VK_LWIN As Integer = &H5B
     Public Const VK_TAB As Integer = &H9
     Public Const SW_RESTORE As Integer = 9
