@@ -1325,64 +1325,64 @@ skip:
         End If
 skiprunstuff:
     End Sub
-    Public Sub clearitem(ByVal bob As Integer)
+    Public Sub clearitem(ByVal item As Integer)
         On Error Resume Next
         Dim searchstring As String
         Dim whichintable As Integer
-        If bob < 73 Then
+        If item < 73 Then
             searchstring = mainpath & "\page1.dat"
-            whichintable = bob
-        ElseIf bob < 145 Then
+            whichintable = item
+        ElseIf item < 145 Then
             searchstring = mainpath & "\page2.dat"
-            whichintable = bob - 72
-        ElseIf bob < 217 Then
+            whichintable = item - 72
+        ElseIf item < 217 Then
             searchstring = mainpath & "\page3.dat"
-            whichintable = bob - 144
-        ElseIf bob < 289 Then
+            whichintable = item - 144
+        ElseIf item < 289 Then
             searchstring = mainpath & "\page4.dat"
-            whichintable = bob - 216
-        ElseIf bob < 361 Then
+            whichintable = item - 216
+        ElseIf item < 361 Then
             searchstring = mainpath & "\page5.dat"
-            whichintable = bob - 288
-        ElseIf bob < 433 Then
+            whichintable = item - 288
+        ElseIf item < 433 Then
             searchstring = mainpath & "\page6.dat"
-            whichintable = bob - 360
-        ElseIf bob < 505 Then
+            whichintable = item - 360
+        ElseIf item < 505 Then
             searchstring = mainpath & "\page7.dat"
-            whichintable = bob - 432
-        ElseIf bob < 577 Then
+            whichintable = item - 432
+        ElseIf item < 577 Then
             searchstring = mainpath & "\page8.dat"
-            whichintable = bob - 504
-        ElseIf bob < 649 Then
+            whichintable = item - 504
+        ElseIf item < 649 Then
             searchstring = mainpath & "\page9.dat"
-            whichintable = bob - 576
-        ElseIf bob < 721 Then
+            whichintable = item - 576
+        ElseIf item < 721 Then
             searchstring = mainpath & "\page10.dat"
-            whichintable = bob - 648
-        ElseIf bob < 793 Then
+            whichintable = item - 648
+        ElseIf item < 793 Then
             searchstring = mainpath & "\page11.dat"
-            whichintable = bob - 720
-        ElseIf bob < 865 Then
+            whichintable = item - 720
+        ElseIf item < 865 Then
             searchstring = mainpath & "\page12.dat"
-            whichintable = bob - 792
-        ElseIf bob < 937 Then
+            whichintable = item - 792
+        ElseIf item < 937 Then
             searchstring = mainpath & "\page13.dat"
-            whichintable = bob - 864
-        ElseIf bob < 1009 Then
+            whichintable = item - 864
+        ElseIf item < 1009 Then
             searchstring = mainpath & "\page14.dat"
-            whichintable = bob - 936
-        ElseIf bob < 1081 Then
+            whichintable = item - 936
+        ElseIf item < 1081 Then
             searchstring = mainpath & "\page15.dat"
-            whichintable = bob - 1008
-        ElseIf bob < 1153 Then
+            whichintable = item - 1008
+        ElseIf item < 1153 Then
             searchstring = mainpath & "\page16.dat"
-            whichintable = bob - 1080
-        ElseIf bob < 1225 Then
+            whichintable = item - 1080
+        ElseIf item < 1225 Then
             searchstring = mainpath & "\page17.dat"
-            whichintable = bob - 1152
-        ElseIf bob < 1297 Then
+            whichintable = item - 1152
+        ElseIf item < 1297 Then
             searchstring = mainpath & "\page18.dat"
-            whichintable = bob - 1224
+            whichintable = item - 1224
         End If
         WritePrivateProfileString(Format(whichintable, "#"), "title", "", searchstring)
         Dim returnstring, returnstring2 As String
@@ -1416,17 +1416,17 @@ skiprunstuff:
         returnstring3 = Space(1024)
         GetPrivateProfileString("main", "defaultback", "0", returnstring3, 1024, mainpath & "\settings.dat")
         thisback = Left(returnstring3, GetPrivateProfileString("main", "defaultback", "0", returnstring3, 1024, mainpath & "\settings.dat"))
-        menutextcolor(bob) = thischar
-        menubackcolor(bob) = thisback
+        menutextcolor(item) = thischar
+        menubackcolor(item) = thisback
         WritePrivateProfileString(Format(whichintable, "#"), "textcolor", thischar, searchstring)
         WritePrivateProfileString(Format(whichintable, "#"), "backcolor", thisback, searchstring)
         WritePrivateProfileString(Format(whichintable, "#"), "icon", "0", searchstring)
-        menutitle(bob) = ""
-        startups(bob) = ""
-        menucenter(bob) = "no"
-        descriptions(bob) = ""
-        menuhide(bob) = "no"
-        icons(bob) = "0"
+        menutitle(item) = ""
+        startups(item) = ""
+        menucenter(item) = "no"
+        descriptions(item) = ""
+        menuhide(item) = "no"
+        icons(item) = "0"
     End Sub
     Public Sub dropmenuitem()
         On Error Resume Next
@@ -1802,7 +1802,7 @@ skippassword:
     Public Const MF_BYPOSITION As Integer = &H400&
     Public Const MF_MENUBARBREAK As Integer = &H20&
 
-    Public Function checkpassword(ByVal bob As Integer) As Integer
+    Public Function checkpassword(ByVal tile As Integer) As Integer
         On Error Resume Next
         Dim returnstring5, searchstring3 As String
         If currentpage = 1 Then
@@ -1914,11 +1914,11 @@ skippassword:
         If currentpage = 18 Then
             pagenumber = 1224
         End If
-        currentitem = bob + pagenumber
+        currentitem = tile + pagenumber
         Dim result As Object
         returnstring5 = Space(1024)
-        GetPrivateProfileString(Format(bob, "#"), "password", "", returnstring5, 1024, searchstring3)
-        If Left(returnstring5, GetPrivateProfileString(Format(bob, "#"), "password", "", returnstring5, 1024, searchstring3)) = "" Then
+        GetPrivateProfileString(Format(tile, "#"), "password", "", returnstring5, 1024, searchstring3)
+        If Left(returnstring5, GetPrivateProfileString(Format(tile, "#"), "password", "", returnstring5, 1024, searchstring3)) = "" Then
             checkpassword = 1
         Else
             dialogcancelled = 0
@@ -1927,7 +1927,7 @@ skippassword:
             If dialogcancelled = 1 Then
                 checkpassword = 3
             Else
-                If correctpassword = Left(returnstring5, GetPrivateProfileString(Format(bob, "#"), "password", "", returnstring5, 1024, searchstring3)) Then
+                If correctpassword = Left(returnstring5, GetPrivateProfileString(Format(tile, "#"), "password", "", returnstring5, 1024, searchstring3)) Then
                     checkpassword = 1
                 Else
                     MsgBox("Invalid password entered.", MsgBoxStyle.Critical, "EasyDesktop")
